@@ -1,0 +1,52 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents StopBTN As System.Windows.Forms.Button
+    Friend WithEvents PlayPauseBTN As System.Windows.Forms.Button
+    Friend WithEvents VideoWindowOutPanel As System.Windows.Forms.Panel
+    Friend WithEvents BottomPanel As System.Windows.Forms.Panel
+    Friend WithEvents SeekTimer As System.Windows.Forms.Timer
+    Friend WithEvents NowTimeSec As System.Windows.Forms.Label
+    Friend WithEvents TotalTimeSec As System.Windows.Forms.Label
+    Friend WithEvents RealtimeTimer As System.Windows.Forms.Timer
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents PopupMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents VideoWidth As System.Windows.Forms.Label
+    Friend WithEvents VideoHeight As System.Windows.Forms.Label
+    Friend WithEvents OpenFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NowhmsTimer As System.Windows.Forms.Timer
+    Friend WithEvents TotalhmsTimer As System.Windows.Forms.Timer
+    Friend WithEvents ForwardBTN As System.Windows.Forms.Button
+    Friend WithEvents BackwardBTN As System.Windows.Forms.Button
+    Friend WithEvents hmssp As System.Windows.Forms.Label
+    Friend WithEvents ForwardTimer As System.Windows.Forms.Timer
+    Friend WithEvents BackwardTimer As System.Windows.Forms.Timer
+    Friend WithEvents OpenURLToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CloseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ScreenSizeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents XHalfSizeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents XNormalSizeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents XOneAndaHalfSizeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents XDoubleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HalfSizeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NormalSizeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OneAndaHalfSizeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DoubleSizeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FSToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StrFSToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AspectToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PSToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ETCConfigureToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PlayControlToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PlayPauseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StopToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SliderES As System.Windows.Forms.PictureBox
+    Friend WithEvents SliderPan As System.Windows.Forms.Panel
+    Friend WithEvents SliderSS As System.Windows.Forms.PictureBox
+    Friend WithEvents Slider As System.Windows.Forms.PictureBox
+    Friend WithEvents VolumeSliderPan As System.Windows.Forms.Panel
+End Class
