@@ -57,8 +57,8 @@ Partial Public Class MainForm
             'backvideo
             .BVNormalToolStripMenuItem = BVNormalToolStripMenuItem.Checked
             .BVFullToolStripMenuItem = BVFullToolStripMenuItem.Checked
-            .DirectXToolStripMenuItem = DirectXnToolStripMenuItem.Checked
-            .DirectXnToolStripMenuItem = DirectXToolStripMenuItem.Checked
+            .DirectXToolStripMenuItem = DirectXToolStripMenuItem.Checked
+            .DirectXnToolStripMenuItem = DirectXnToolStripMenuItem.Checked
             .Direct3D9RendererToolStripMenuItem = Direct3D9RendererToolStripMenuItem.Checked
             .OpenGLToolStripMenuItem = OpenGLToolStripMenuItem.Checked
             .OpenGLYUVToolStripMenuItem = OpenGLYUVToolStripMenuItem.Checked

@@ -88,57 +88,19 @@ Partial Public Class MainForm
     ''' </summary>
     Private Const WM_NCLBUTTONDOWN As Integer = &HA1
     Public BottomPanelH As Double
-    Private OldY As Object
-    Private NewX As Object
-    Private NewY As Object
     Private TimeEX As Object
-    Private MVShow As Boolean
     Private RzWidth As String
     Private RzHeight As String
     Private RzX As String
     Private RzY As String
     '------------------起動時の設定----------------
-    Public contrastVS As Integer
-    Public saturationVS As Integer
-    Public gammaVS As Integer
-    Private AsHeightV As Integer
-    Private DetailInfoBool As Boolean
-    Private RefAudioStreamFStr As String
-    Private RefSubtitleStreamFStr As String
-    Private SubTaskLoop1 As Boolean
-    Private SubTaskLoop2 As Boolean
-    Public EQ2V As Integer
-    Public EQ3V As Integer
-    Public EQ4V As Integer
-    Public EQ5V As Integer
-    Public EQ7V As Integer
-    Public EQ8V As Integer
-    Public EQ9V As Integer
-    Public EQ10V As Integer
-    Public EQCHKV As Boolean
-    Public ScaleUpDownV As Single
-    Public LineSUpDownV As Integer
-    Public ItalicCheckBoxV As Boolean
-    Public OutlineColourPanelV As Integer
-    Public PrimaryColourTrackBarV As Integer
-    Public BackColourTrackBarV As Integer
-    Public OutlineUpDownV As Single
-    Public ShadowUpDownV As Single
-    Public EncComboBoxV As String
-    Public UnicodeCHKV As Boolean
-    Public setassCheckBoxV As Boolean
-    Public NPosNumericUpDownV As Integer
-    Public NBlurNumericUpDownV As Single
     ''' <summary>
     ''' These are also Object and are late-bound like OldX and its neighbours.
     ''' </summary>
     Private ForwardTimerMV As Object
     Private BackwardTimerMV As Object
     Private GETPPV As Integer
-    Private InterlacedVStr As String
 
-    Public SelectPlayIndexID As Integer
-    Private ExitSign As Boolean
 #Region " Windows フォーム デザイナで生成されたコード "
 
     Private components As System.ComponentModel.IContainer
