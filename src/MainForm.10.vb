@@ -14,11 +14,9 @@ Partial Public Class MainForm
     Private Sub MainForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.Text = "LMPlayer v" & My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & "." & My.Application.Info.Version.Build
         ' Every menu check that FormClosed saves comes back under the item's own name.
+        Dim Items As Dictionary(Of String, ToolStripMenuItem) = MenuItems().ToDictionary(Function(I) I.Name)
         For Each P As System.Configuration.SettingsProperty In My.Settings.Properties
-            Dim Found As ToolStripItem() = PopupMenu.Items.Find(P.Name, True)
-            If P.Name.EndsWith("ToolStripMenuItem") AndAlso Found.Length > 0 Then
-                DirectCast(Found(0), ToolStripMenuItem).Checked = My.Settings(P.Name)
-            End If
+            If Items.ContainsKey(P.Name) Then Items(P.Name).Checked = My.Settings(P.Name)
         Next
         With My.Settings
             SwscaleResizeWToolStripTextBox.Text = .SwscaleResizeWToolStripTextBox
@@ -59,6 +57,9 @@ Partial Public Class MainForm
             Next
         End With
         VolumeSlider.Left = (VolumeSliderPan.Width - VolumeSlider.Width) * Val(VolVal.Text) / 100
+        ' The engine's output is marshalled through OutputBox.InvokeRequired; a hidden control has no
+        ' handle of its own, and without one Mono answers False on every thread.
+        Dim OutputBoxHandle As IntPtr = OutputBox.Handle
         If FunctionCls.LangSel() <> "Auto-select" Then MAINLANGLOAD()
 
         ' Files given on the command line (MyApplication_Startup) play as opened ones do.
@@ -84,15 +85,7 @@ Partial Public Class MainForm
     ''' </summary>
     Private Sub MAINLANGLOAD()
         Dim Controls As New List(Of Object) From {BackwardBTN, PlayPauseBTN, StopBTN, ForwardBTN}
-        Dim Pending As New List(Of ToolStripItem)(PopupMenu.Items.Cast(Of ToolStripItem))
-        While Pending.Count > 0
-            Dim Item As ToolStripItem = Pending(0)
-            Pending.RemoveAt(0)
-            If TypeOf Item Is ToolStripMenuItem AndAlso Item IsNot LangToolStripMenuItem Then
-                Controls.Add(Item)
-                Pending.AddRange(DirectCast(Item, ToolStripMenuItem).DropDownItems.Cast(Of ToolStripItem))
-            End If
-        End While
+        Controls.AddRange(MenuItems().Where(Function(I) I.Name <> ""))
         Dim Fields = GetType(MainForm).GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public) _
                      .Where(Function(F) F.FieldType Is GetType(String) AndAlso (F.Name.StartsWith("MainForm") OrElse F.Name.EndsWith("FilesStr")))
         If BuiltInTexts Is Nothing Then
@@ -140,6 +133,17 @@ Partial Public Class MainForm
     End Sub
 
 #End Region
+
+    ''' <summary>Every item of the right-click menu and of its submenus.</summary>
+    Private Function MenuItems() As List(Of ToolStripMenuItem)
+        Dim Items As New List(Of ToolStripMenuItem)(PopupMenu.Items.OfType(Of ToolStripMenuItem))
+        Dim i As Integer = 0
+        While i < Items.Count
+            Items.AddRange(Items(i).DropDownItems.OfType(Of ToolStripMenuItem))
+            i += 1
+        End While
+        Return Items
+    End Function
 
 #Region " Open, play, stop "
 
@@ -921,7 +925,10 @@ Partial Public Class MainForm
         If BottomPanel.Visible Then BottomPanelH = BottomPanel.Height
         Dim Show As Boolean = FormBorderStyle <> FormBorderStyle.None OrElse Not BVFullToolStripMenuItem.Checked _
                               OrElse PointToClient(MousePosition).Y >= ClientSize.Height - BottomPanelH
-        If BottomPanel.Visible <> Show Then BottomPanel.Visible = Show
+        If BottomPanel.Visible <> Show Then
+            BottomPanel.Visible = Show
+            VideoWindowOutPanel.Height = MainPanel.ClientSize.Height - If(Show, BottomPanel.Height, 0)
+        End If
     End Sub
 
     Private Sub MoveVideo(ByVal L As Double, ByVal T As Double, ByVal W As Double, ByVal H As Double)

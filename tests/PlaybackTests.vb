@@ -56,9 +56,9 @@ Public Class PlaybackTests
         Dim F As LMPlayer.MainForm = MainWindow()
         Dim Id As Integer = F.SelectPlayIndexID
         Run(Sub() F.PlayPauseBTN.PerformClick())
-        Assert.Equal("yes", Ask("pause"))
+        Assert.True(Settles(Function() Ask("pause") = "yes"))
         Run(Sub() F.PlayPauseToolStripMenuItem.PerformClick())
-        Assert.Equal("no", Ask("pause"))
+        Assert.True(Settles(Function() Ask("pause") = "no"))
         Run(Sub() F.StopBTN.PerformClick())
         Assert.True(WaitFor(Function() Not F.OpenVL))
         Assert.Equal(Id, F.SelectPlayIndexID)

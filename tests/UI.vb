@@ -174,3 +174,17 @@ Public Module Engine
     End Function
 
 End Module
+
+Public Module Polling
+
+    ''' <summary>Asks again, from the test's own thread, until Condition holds.</summary>
+    Public Function Settles(ByVal Condition As Func(Of Boolean), Optional ByVal Seconds As Integer = 10) As Boolean
+        Dim Deadline As Date = Date.Now.AddSeconds(Seconds)
+        Do
+            If Condition() Then Return True
+            If Date.Now > Deadline Then Return False
+            Threading.Thread.Sleep(100)
+        Loop
+    End Function
+
+End Module

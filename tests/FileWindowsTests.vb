@@ -1,0 +1,69 @@
+Imports Microsoft.Win32
+
+Public Class FileWindowsTests
+
+    <Fact>
+    Public Sub FileInfoShowsTheReportOfThePlayingFile()
+        Play("movie.mkv")
+        Dim F As LMPlayer.MainForm = MainWindow()
+        Dim Report As String = Run(Function()
+                                       F.FileInfoToolStripMenuItem.PerformClick()
+                                       Return LMPlayer.My.MyProject.Forms.FileInfoForm.FileInfoTextBox.Text
+                                   End Function)
+        Assert.Contains("Matroska", Report)
+        Assert.Contains("MPEG-4 Visual", Report)
+        Assert.Matches("Duration\s+: 30 s", Report)
+        Assert.Contains("movie.mkv - ", Run(Function() LMPlayer.My.MyProject.Forms.FileInfoForm.Text))
+        Run(Sub() LMPlayer.My.MyProject.Forms.FileInfoForm.Close())
+        StopPlaying()
+    End Sub
+
+    ''' <summary>Apply ends with the shell's notification, a Windows call that Mono has not.</summary>
+    Private Shared Sub Apply(ByVal Window As LMPlayer.FileConForm)
+        Try
+            Window.ExtensionApplyBTN.PerformClick()
+        Catch ex As DllNotFoundException
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ApplyWritesTheCheckedAssociationsAndRemovesTheOthers()
+        Dim Extensions As String() = Nothing
+        Dim Root As RegistryKey = Registry.ClassesRoot
+        Dim Kept As New Dictionary(Of String, Object)
+        Dim Window As LMPlayer.FileConForm = Run(Function()
+                                                    MainWindow().FileConFormToolStripMenuItem.PerformClick()
+                                                    Return LMPlayer.My.MyProject.Forms.FileConForm
+                                                End Function)
+        Extensions = Run(Function() Window.ExtensionListView.Items.Cast(Of ListViewItem).Select(Function(I) I.Text).ToArray())
+        Assert.Equal(18, Extensions.Length)
+        For Each E As String In Extensions
+            Dim Key As RegistryKey = Root.OpenSubKey(E)
+            Kept(E) = If(Key Is Nothing, Nothing, Key.GetValue(""))
+        Next
+        Try
+            Run(Sub()
+                    For Each I As ListViewItem In Window.ExtensionListView.Items
+                        I.Checked = I.Text = ".mkv"
+                    Next
+                    Apply(Window)
+                End Sub)
+            Assert.Equal("LMPlayer.mkv", Root.OpenSubKey(".mkv").GetValue(""))
+            Assert.EndsWith(" ""%l"" ", CStr(Root.OpenSubKey("LMPlayer.mkv\shell\open\command").GetValue("")))
+            Assert.Null(Root.OpenSubKey(".avi").GetValue(""))
+            Assert.Null(Root.OpenSubKey("LMPlayer.avi"))
+            Run(Sub()
+                    Window.ExtensionListView.Items(6).Checked = False
+                    Apply(Window)
+                End Sub)
+            Assert.Null(Root.OpenSubKey("LMPlayer.mkv"))
+        Finally
+            Run(Sub() Window.Close())
+            For Each E As String In Extensions
+                Root.DeleteSubKeyTree("LMPlayer" & E, False)
+                If Kept(E) Is Nothing Then Root.DeleteSubKeyTree(E, False) Else Root.CreateSubKey(E).SetValue("", Kept(E))
+            Next
+        End Try
+    End Sub
+
+End Class
