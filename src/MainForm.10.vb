@@ -12,7 +12,6 @@ Partial Public Class MainForm
 #Region " Start-up and shutdown "
 
     Private Sub MainForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        Me.Text = "LMPlayer v" & My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & "." & My.Application.Info.Version.Build
         ' Every menu check that FormClosed saves comes back under the item's own name.
         Dim Items As Dictionary(Of String, ToolStripMenuItem) = MenuItems().ToDictionary(Function(I) I.Name)
         For Each P As System.Configuration.SettingsProperty In My.Settings.Properties
@@ -167,7 +166,7 @@ Partial Public Class MainForm
             DragDropV = Nothing
         Else
             OpenFileDialog1.FileName = ""
-            OpenFileDialog1.Filter = MainSupportedFilesStr & "|*.avs;*.3g2;*.3gp;*.asf;*.avi;*.flv;*.k3g;*.m2t;*.m2ts;*.mkv;*.mov;*.mpg;*.mpeg;*.mp4;*.mts;*.rm;*.skm;*.wmv;*.tp;*.trp;*.ts;*.tta;*.m2ts;*.m2v;*.mpv;*.pva;*.rmvb;*.vob;*.vro;*.aac;*.ac3;*.amr;*.dts;*.flac;*.m4a;*.mp2;*.mp3;*.mp4;*.ogg;*.ra;*.ram;*.wav;*.webm;*.wma;*.wv|" & MainVideoFilesStr & "|*.avs;*.3g2;*.3gp;*.asf;*.avi;*.flv;*.k3g;*.m2t;*.m2ts;*.mkv;*.mov;*.mpg;*.mpeg;*.mp4;*.mts;*.rm;*.skm;*.wmv;*.tp;*.trp;*.ts;*.m2ts;*.m2v;*.mpv;*.pva;*.rmvb;*.vob;*.vro;*.webm|" & MainAudioFilesStr & "|*.& avs;*.aac;*.ac3;*.amr;*.dts;*.flac;*.m4a;*.mp2;*.mp3;*.mp4;*.ogg;*.ra;*.ram;*.tta;*.wav;*.wma;*.wv|" & MainAllFilesStr & "|*.*"
+            OpenFileDialog1.Filter = PlaylistForm.FileFilter()
             If OpenFileDialog1.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
             Files.AddRange(OpenFileDialog1.FileNames)
         End If

@@ -168,12 +168,24 @@ Public NotInheritable Class WindowsAPIs
         Loop
     End Function
 
-    ''' <summary>Ends the child process with ExitCode.</summary>
+    ''' <summary>
+    ''' Ends the child process with ExitCode; where /proc tells, the processes it forked (the
+    ''' engine's stream cache) end with it, as its threads do on Windows.
+    ''' </summary>
     Public Shared Function TerminateProcess(ByVal ProcessHandle As IntPtr, ByVal ExitCode As UInteger) As Boolean
         Dim C As Child = Find(ProcessHandle)
         If C Is Nothing Then Return False
         Try
-            If Not C.Process.HasExited Then C.Process.Kill()
+            If C.Process.HasExited Then Return True
+            If Directory.Exists("/proc") Then
+                For Each D As String In Directory.GetDirectories("/proc")
+                    Try
+                        If File.ReadAllText(D & "/stat").Split(")"c).Last().Split(" "c)(2) = CStr(C.Process.Id) Then Process.GetProcessById(CInt(Path.GetFileName(D))).Kill()
+                    Catch ex As Exception
+                    End Try
+                Next
+            End If
+            C.Process.Kill()
             Return True
         Catch ex As Exception
             Return False

@@ -11,7 +11,10 @@ Public Class StartupTests
         Info.EnvironmentVariables("HOME") = Home
         Info.EnvironmentVariables("XDG_CONFIG_HOME") = Path.Combine(Home, ".config")
         Dim P As Process = Process.Start(Info)
-        If Wait Then Assert.True(P.WaitForExit(60000))
+        If Wait AndAlso Not P.WaitForExit(60000) Then
+            P.Kill()
+            Assert.Fail(Program & " " & Arguments & " did not end")
+        End If
         Return P
     End Function
 
