@@ -991,24 +991,29 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    ''' <summary>Follows the mouse: a move shows a hidden cursor again.</summary>
+    ''' <summary>Shows a hidden cursor again as soon as the mouse moves.</summary>
     Private Sub CursorTimer2_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles CursorTimer2.Tick
+        If MVHide AndAlso (MousePosition.X <> OldX OrElse MousePosition.Y <> OldY) Then
+            Cursor.Show()
+            MVHide = False : MVShow = True
+            TimeEX = 0
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Hides the cursor once it has stood still over playing video for two seconds. (Under Mono
+    ''' each reading of the mouse position holds the X server, so it is read here, not every tick.)
+    ''' </summary>
+    Private Sub CursorTimer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles CursorTimer1.Tick
+        If Not OpenVL OrElse MVHide Then Exit Sub
         NewX = MousePosition.X : NewY = MousePosition.Y
         If NewX <> OldX OrElse NewY <> OldY Then
             OldX = NewX : OldY = NewY
             TimeEX = 0
-            If MVHide Then
-                Cursor.Show()
-                MVHide = False : MVShow = True
-            End If
+        Else
+            TimeEX += 1
         End If
-    End Sub
-
-    ''' <summary>Hides the cursor once it has stood still over playing video for two seconds.</summary>
-    Private Sub CursorTimer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles CursorTimer1.Tick
-        TimeEX += 1
-        If TimeEX >= 20 AndAlso Not MVHide AndAlso OpenVL AndAlso _
-           VideoWindowOutPanel.ClientRectangle.Contains(VideoWindowOutPanel.PointToClient(MousePosition)) Then
+        If TimeEX >= 20 AndAlso VideoWindowOutPanel.ClientRectangle.Contains(VideoWindowOutPanel.PointToClient(New Point(NewX, NewY))) Then
             Cursor.Hide()
             MVHide = True : MVShow = False
         End If

@@ -78,7 +78,13 @@ Public Module UI
     Public Function MainWindow() As LMPlayer.MainForm
         Return Run(Function()
                        Dim F As LMPlayer.MainForm = LMPlayer.My.MyProject.Forms.MainForm
-                       If Not F.Visible Then F.Show()
+                       If Not F.Visible Then
+                           ' The mouse stays off the window: Mono's reading of the mouse position
+                           ' descends the windows under it and spins when the engine's window goes
+                           ' meanwhile.
+                           Cursor.Position = New Point(Screen.PrimaryScreen.Bounds.Right - 1, Screen.PrimaryScreen.Bounds.Bottom - 1)
+                           F.Show()
+                       End If
                        Return F
                    End Function)
     End Function
