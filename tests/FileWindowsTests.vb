@@ -11,7 +11,7 @@ Public Class FileWindowsTests
                                        Return LMPlayer.My.MyProject.Forms.FileInfoForm.FileInfoTextBox.Text
                                    End Function)
         Assert.Contains("Matroska", Report)
-        Assert.Contains("MPEG-4 Visual", Report)
+        Assert.Contains("AVC", Report)
         Assert.Matches("Duration\s+: 30 s", Report)
         Assert.Contains("movie.mkv - ", Run(Function() LMPlayer.My.MyProject.Forms.FileInfoForm.Text))
         Run(Sub() LMPlayer.My.MyProject.Forms.FileInfoForm.Close())

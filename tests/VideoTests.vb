@@ -62,14 +62,14 @@ Public Class VideoTests
         Run(Sub() F.AspectComboBox.Text = "AspectOutput")
 
         Run(Sub() F.DoubleSizeToolStripMenuItem.PerformClick())
-        Assert.Equal(New Size(256, 192), Run(Function() F.VideoWindowOutPanel.Size))
+        Assert.Equal(New Size(640, 480), Run(Function() F.VideoWindowOutPanel.Size))
 
         Run(Sub() F.VSPToolStripMenuItem.PerformClick())
-        Assert.Equal(New Rectangle(-5, -5, 266, 202), Run(Function() F.DMVideoWindow.Bounds))
+        Assert.Equal(New Rectangle(-5, -5, 650, 490), Run(Function() F.DMVideoWindow.Bounds))
         Run(Sub() F.VRMToolStripMenuItem.PerformClick())
         Assert.Equal(5, Run(Function() F.DMVideoWindow.Left))
         Run(Sub() F.VPResetToolStripMenuItem.PerformClick())
-        Assert.Equal(New Rectangle(0, 0, 256, 192), Run(Function() F.DMVideoWindow.Bounds))
+        Assert.Equal(New Rectangle(0, 0, 640, 480), Run(Function() F.DMVideoWindow.Bounds))
 
         Dim Window As Rectangle = Run(Function() F.Bounds)
         Run(Sub()
@@ -112,8 +112,8 @@ Public Class VideoTests
         Assert.Equal("StrFS", Field("StrFullV"))
         Press(Keys.Enter)
         Assert.Equal(FormBorderStyle.Sizable, F.FormBorderStyle)
-        Press(Keys.D2)
-        Assert.Equal(New Size(128, 96), Run(Function() F.VideoWindowOutPanel.Size))
+        Press(Keys.D4)
+        Assert.Equal(New Size(640, 480), Run(Function() F.VideoWindowOutPanel.Size))
         Press(Keys.Space)
         Assert.True(Settles(Function() Ask("pause") = "yes"))
         Press(Keys.Control Or Keys.Space)
