@@ -107,8 +107,17 @@ Partial Public Class MainForm
             Dim Reader As New XmlTextReader(New StreamReader(FunctionCls.AppInfoDirectoryPath & "\lang\" & LF, Encoding.UTF8))
             Reader.XmlResolver = Nothing
             Try
+                ' A text is an element's or an attribute's: the main window's many texts stand as
+                ' attributes, so the other windows, which act on every element they read, have few.
                 While Reader.Read()
-                    If Reader.NodeType = XmlNodeType.Element Then Texts(Reader.Name) = Reader.ReadString()
+                    If Reader.NodeType = XmlNodeType.Element Then
+                        Dim Name As String = Reader.Name
+                        While Reader.MoveToNextAttribute()
+                            Texts(Reader.Name) = Reader.Value
+                        End While
+                        Reader.MoveToElement()
+                        Texts(Name) = Reader.ReadString()
+                    End If
                 End While
                 Dim FontNameL As String = If(Environment.OSVersion.Version.Major < 6 AndAlso Texts.ContainsKey("FontNameXP"), "FontNameXP", "FontName")
                 If Texts.ContainsKey(FontNameL) Then
