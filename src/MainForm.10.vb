@@ -512,7 +512,9 @@ Partial Public Class MainForm
 
     Private Sub RealtimeTimer_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles RealtimeTimer.Tick
         PlayPauseBTN.Text = If(PlayVL = "PLAY", MainFormPauseBTN, MainFormPlayBTN)
-        TopMost = OnTopMostToolStripMenuItem.Checked OrElse (PlayTopMostToolStripMenuItem.Checked AndAlso OpenVL)
+        ' The timer ticks every millisecond; the window's stacking is touched only when it changes.
+        Dim OnTop As Boolean = OnTopMostToolStripMenuItem.Checked OrElse (PlayTopMostToolStripMenuItem.Checked AndAlso OpenVL)
+        If TopMost <> OnTop Then TopMost = OnTop
     End Sub
 
     ''' <summary>Hides the OSD label once its period is over.</summary>
