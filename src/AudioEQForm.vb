@@ -15,7 +15,7 @@ Public Class AudioEQForm
         ' and nothing is sent.
         SAVESET()
         If EQChk.Checked Then
-            MainForm.MsgSend("pausing_keep_force af_eq_set_bands " & EQ1.Value & ":" & EQ2.Value & ":" & EQ3.Value & ":" & EQ4.Value & ":" & EQ5.Value & ":" & EQ6.Value & ":" & EQ7.Value & ":" & EQ8.Value & ":" & EQ9.Value & ":" & EQ10.Value & " ")
+            MainForm.MsgSend("pausing_keep_force af_cmdline equalizer " & EQ1.Value & ":" & EQ2.Value & ":" & EQ3.Value & ":" & EQ4.Value & ":" & EQ5.Value & ":" & EQ6.Value & ":" & EQ7.Value & ":" & EQ8.Value & ":" & EQ9.Value & ":" & EQ10.Value & " ")
         End If
         EQ1Label.Text = EQ1.Value
         EQ2Label.Text = EQ2.Value

@@ -212,6 +212,8 @@ Public Class FileConForm
             End If
         Next
         ' Sent once, after all items, so Explorer refreshes association icons and verbs.
-        SHChangeNotify(SHCNE_ASSOCCHANGED, SHCNF_IDLIST, IntPtr.Zero, IntPtr.Zero)
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then
+            SHChangeNotify(SHCNE_ASSOCCHANGED, SHCNF_IDLIST, IntPtr.Zero, IntPtr.Zero)
+        End If
     End Sub
 End Class

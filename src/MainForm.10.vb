@@ -9,6 +9,9 @@ Partial Public Class MainForm
     ''' <summary>Texts, fonts and strings before any language file was applied, for Auto-select.</summary>
     Private BuiltInTexts As Dictionary(Of String, Object)
 
+    ''' <summary>The engine last started again only to apply options (RefreshFN), not to play a file.</summary>
+    Private RestartV As Boolean
+
 #Region " Start-up and shutdown "
 
     Private Sub MainForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -243,6 +246,7 @@ Partial Public Class MainForm
         PlayTaskTimer.Enabled = True
         DetailStreamInfoTimer.Enabled = True
         If RefBool Then Refresh_OSD() Else FileName_OSD()
+        RestartV = RefBool
         RefBool = False
     End Sub
 
@@ -262,6 +266,7 @@ Partial Public Class MainForm
         Next
         O.Append(" -volume " & Val(VolVal.Text))
         If StartPos > 0 Then O.Append(" -ss " & StartPos.ToString(Inv))
+        If rateM <> 1 Then O.Append(" -speed " & rateM.ToString(Inv))
         For i As Integer = 0 To 10
             If DirectCast(SwscaleToolStripMenuItem.DropDownItems(i + 2), ToolStripMenuItem).Checked Then O.Append(" -sws " & i)
         Next
@@ -320,7 +325,8 @@ Partial Public Class MainForm
             If Item.Checked AndAlso Ch(i) > 0 Then O.Append(" -channels " & Ch(i))
             If Item.Checked AndAlso Item.Name.StartsWith("dolby") Then O.Append(" -af-add surround")
         Next
-        If HeadrelatedTransferFunctionHRTFToolStripMenuItem.Checked Then O.Append(" -af-add hrtf")
+        ' The hrtf filter takes 48 kHz only.
+        If HeadrelatedTransferFunctionHRTFToolStripMenuItem.Checked Then O.Append(" -af-add lavcresample=48000,hrtf")
         For Each Item As ToolStripItem In SamplerateToolStripMenuItem.DropDownItems
             If TypeOf Item Is ToolStripMenuItem AndAlso DirectCast(Item, ToolStripMenuItem).Checked Then
                 If Val(Mid(Item.Name, 3)) > 0 Then O.Append(" -srate " & Val(Mid(Item.Name, 3)))
@@ -333,6 +339,7 @@ Partial Public Class MainForm
         If volnormToolStripMenuItem.Checked Then O.Append(" -af-add volnorm")
         If EQCHKV Then O.Append(" -af-add equalizer=" & String.Join(Of Integer)(":", {EQ1V, EQ2V, EQ3V, EQ4V, EQ5V, EQ6V, EQ7V, EQ8V, EQ9V, EQ10V}))
         If audio_delayV <> 0 Then O.Append(" -delay " & audio_delayV.ToString(Inv))
+        If sub_delayV <> 0 Then O.Append(" -subdelay " & sub_delayV.ToString(Inv))
 
         ' Subtitles: the external file beside the media file, its encoding, the ASS style or the
         ' plain-text look.
@@ -349,6 +356,9 @@ Partial Public Class MainForm
                 O.Append(" -subcp " & Enc)
             ElseIf InStr(EncComboBoxV, "(") Then
                 O.Append(" -subcp " & Split(Split(EncComboBoxV, "(")(1), ")")(0))
+            Else
+                ' Auto Select: the engine guesses the encoding of Korean text, falling back to CP949.
+                O.Append(" -subcp enca:ko:cp949")
             End If
         End If
         If setassCheckBoxV Then
@@ -448,7 +458,7 @@ Partial Public Class MainForm
         ForwardBTN.Enabled = True
         NowhmsTimer.Enabled = True
         TotalhmsTimer.Enabled = True
-        If PlayStartOriginSizePlayToolStripMenuItem.Checked AndAlso WindowState = FormWindowState.Normal Then
+        If PlayStartOriginSizePlayToolStripMenuItem.Checked AndAlso WindowState = FormWindowState.Normal AndAlso Not RestartV Then
             NormalSizeToolStripMenuItem_Click(Nothing, Nothing)
         Else
             VideoResize()
@@ -640,7 +650,8 @@ Partial Public Class MainForm
     Private Sub SetVolume(ByVal Volume As Integer)
         VolVal.Text = Math.Max(0, Math.Min(100, Volume))
         If Not VOLNOWMOVE Then VolumeSlider.Left = (VolumeSliderPan.Width - VolumeSlider.Width) * VolVal.Text / 100
-        MsgSend("pausing_keep_force volume " & VolVal.Text & " 1")
+        ' The engine's volume command would unmute it; while muted the level waits for unmuting.
+        If Not MuteToolStripMenuItem.Checked Then MsgSend("pausing_keep_force volume " & VolVal.Text & " 1")
         ShowOSD(MainFormSoundOSD & " " & VolVal.Text)
     End Sub
 
@@ -675,6 +686,7 @@ Partial Public Class MainForm
     Private Sub MuteToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MuteToolStripMenuItem.Click
         MuteToolStripMenuItem.Checked = Not MuteToolStripMenuItem.Checked
         MsgSend("pausing_keep_force mute " & If(MuteToolStripMenuItem.Checked, 1, 0))
+        If Not MuteToolStripMenuItem.Checked Then MsgSend("pausing_keep_force volume " & VolVal.Text & " 1")
         ShowOSD(If(MuteToolStripMenuItem.Checked, MainFormMuteOSD, MainFormXMuteOSD))
     End Sub
 
@@ -925,6 +937,10 @@ Partial Public Class MainForm
     Private Sub WindowChoice_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BVNormalToolStripMenuItem.Click, BVFullToolStripMenuItem.Click, _
         OnTopMostToolStripMenuItem.Click, PlayTopMostToolStripMenuItem.Click, OffTopMostToolStripMenuItem.Click
         CheckOnly(sender)
+    End Sub
+
+    Private Sub PlayStartOriginSizePlayToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PlayStartOriginSizePlayToolStripMenuItem.Click
+        PlayStartOriginSizePlayToolStripMenuItem.Checked = Not PlayStartOriginSizePlayToolStripMenuItem.Checked
     End Sub
 
     ''' <summary>

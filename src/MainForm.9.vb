@@ -107,12 +107,14 @@ Partial Public Class MainForm
         PIdleToolStripMenuItem.Checked = False
         ' The engine process is changed only when a handle is held. This player process is then
         ' set to the same class.
-        If Not (ProcessHandle = Nothing) Then
-            ' Without the right to raise priority to realtime, Windows gives the process high
-            ' priority instead.
-            SetPriorityClass(CType(ProcessHandle, Integer), MainForm.PriorityClass.REALTIME_PRIORITY_CLASS)
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then
+            If Not (ProcessHandle = Nothing) Then
+                ' Without the right to raise priority to realtime, Windows gives the process high
+                ' priority instead.
+                SetPriorityClass(CType(ProcessHandle, Integer), MainForm.PriorityClass.REALTIME_PRIORITY_CLASS)
+            End If
+            If GetCurrentProcess <> 0 Then SetPriorityClass(GetCurrentProcess(), MainForm.PriorityClass.REALTIME_PRIORITY_CLASS)
         End If
-        If GetCurrentProcess <> 0 Then SetPriorityClass(GetCurrentProcess(), MainForm.PriorityClass.REALTIME_PRIORITY_CLASS)
     End Sub
     Private Sub PHighToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PHighToolStripMenuItem.Click
         PRealtimeToolStripMenuItem.Checked = False
@@ -121,10 +123,12 @@ Partial Public Class MainForm
         PNormalToolStripMenuItem.Checked = False
         PBelowNormalToolStripMenuItem.Checked = False
         PIdleToolStripMenuItem.Checked = False
-        If Not (ProcessHandle = Nothing) Then
-            SetPriorityClass(CType(ProcessHandle, Integer), MainForm.PriorityClass.HIGH_PRIORITY_CLASS)
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then
+            If Not (ProcessHandle = Nothing) Then
+                SetPriorityClass(CType(ProcessHandle, Integer), MainForm.PriorityClass.HIGH_PRIORITY_CLASS)
+            End If
+            If GetCurrentProcess <> 0 Then SetPriorityClass(GetCurrentProcess(), MainForm.PriorityClass.HIGH_PRIORITY_CLASS)
         End If
-        If GetCurrentProcess <> 0 Then SetPriorityClass(GetCurrentProcess(), MainForm.PriorityClass.HIGH_PRIORITY_CLASS)
     End Sub
     Private Sub PAboveNormalToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PAboveNormalToolStripMenuItem.Click
         PRealtimeToolStripMenuItem.Checked = False
@@ -133,10 +137,12 @@ Partial Public Class MainForm
         PNormalToolStripMenuItem.Checked = False
         PBelowNormalToolStripMenuItem.Checked = False
         PIdleToolStripMenuItem.Checked = False
-        If Not (ProcessHandle = Nothing) Then
-            SetPriorityClass(CType(ProcessHandle, Integer), MainForm.PriorityClass.ABOVE_NORMAL_PRIORITY_CLASS)
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then
+            If Not (ProcessHandle = Nothing) Then
+                SetPriorityClass(CType(ProcessHandle, Integer), MainForm.PriorityClass.ABOVE_NORMAL_PRIORITY_CLASS)
+            End If
+            If GetCurrentProcess <> 0 Then SetPriorityClass(GetCurrentProcess(), MainForm.PriorityClass.ABOVE_NORMAL_PRIORITY_CLASS)
         End If
-        If GetCurrentProcess <> 0 Then SetPriorityClass(GetCurrentProcess(), MainForm.PriorityClass.ABOVE_NORMAL_PRIORITY_CLASS)
     End Sub
     Private Sub PNormalToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PNormalToolStripMenuItem.Click
         PRealtimeToolStripMenuItem.Checked = False
@@ -145,10 +151,12 @@ Partial Public Class MainForm
         PNormalToolStripMenuItem.Checked = True
         PBelowNormalToolStripMenuItem.Checked = False
         PIdleToolStripMenuItem.Checked = False
-        If Not (ProcessHandle = Nothing) Then
-            SetPriorityClass(CType(ProcessHandle, Integer), MainForm.PriorityClass.NORMAL_PRIORITY_CLASS)
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then
+            If Not (ProcessHandle = Nothing) Then
+                SetPriorityClass(CType(ProcessHandle, Integer), MainForm.PriorityClass.NORMAL_PRIORITY_CLASS)
+            End If
+            If GetCurrentProcess <> 0 Then SetPriorityClass(GetCurrentProcess(), MainForm.PriorityClass.NORMAL_PRIORITY_CLASS)
         End If
-        If GetCurrentProcess <> 0 Then SetPriorityClass(GetCurrentProcess(), MainForm.PriorityClass.NORMAL_PRIORITY_CLASS)
     End Sub
     Private Sub PBelowNormalToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PBelowNormalToolStripMenuItem.Click
         PRealtimeToolStripMenuItem.Checked = False
@@ -157,10 +165,12 @@ Partial Public Class MainForm
         PNormalToolStripMenuItem.Checked = False
         PBelowNormalToolStripMenuItem.Checked = True
         PIdleToolStripMenuItem.Checked = False
-        If Not (ProcessHandle = Nothing) Then
-            SetPriorityClass(CType(ProcessHandle, Integer), MainForm.PriorityClass.BELOW_NORMAL_PRIORITY_CLASS)
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then
+            If Not (ProcessHandle = Nothing) Then
+                SetPriorityClass(CType(ProcessHandle, Integer), MainForm.PriorityClass.BELOW_NORMAL_PRIORITY_CLASS)
+            End If
+            If GetCurrentProcess <> 0 Then SetPriorityClass(GetCurrentProcess(), MainForm.PriorityClass.BELOW_NORMAL_PRIORITY_CLASS)
         End If
-        If GetCurrentProcess <> 0 Then SetPriorityClass(GetCurrentProcess(), MainForm.PriorityClass.BELOW_NORMAL_PRIORITY_CLASS)
     End Sub
     Private Sub PIdleToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PIdleToolStripMenuItem.Click
         PRealtimeToolStripMenuItem.Checked = False
@@ -169,10 +179,12 @@ Partial Public Class MainForm
         PNormalToolStripMenuItem.Checked = False
         PBelowNormalToolStripMenuItem.Checked = False
         PIdleToolStripMenuItem.Checked = True
-        If Not (ProcessHandle = Nothing) Then
-            SetPriorityClass(CType(ProcessHandle, Integer), MainForm.PriorityClass.IDLE_PRIORITY_CLASS)
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then
+            If Not (ProcessHandle = Nothing) Then
+                SetPriorityClass(CType(ProcessHandle, Integer), MainForm.PriorityClass.IDLE_PRIORITY_CLASS)
+            End If
+            If GetCurrentProcess <> 0 Then SetPriorityClass(GetCurrentProcess(), MainForm.PriorityClass.IDLE_PRIORITY_CLASS)
         End If
-        If GetCurrentProcess <> 0 Then SetPriorityClass(GetCurrentProcess(), MainForm.PriorityClass.IDLE_PRIORITY_CLASS)
     End Sub
     ''' <summary>
     ''' The nine decoder thread items form one exclusive choice: automatic or one to eight. The

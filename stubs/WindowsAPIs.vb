@@ -21,11 +21,11 @@ Public NotInheritable Class WindowsAPIs
 
     Private Shared ReadOnly Children As New Dictionary(Of IntPtr, Child)
     Private Shared ReadOnly ByHandle As New Dictionary(Of SafeHandle, Child)
-    Private Shared NextId As Long = 0
 
     ''' <summary>
     ''' Starts FileName with Arguments, its standard input and output piped (standard error joins
-    ''' the output). Answers False when the program cannot be started.
+    ''' the output); ProcessHandle is the child's own process handle. Answers False when the
+    ''' program cannot be started.
     ''' </summary>
     Public Shared Function CreateChildProcess(ByVal FileName As String, ByVal Arguments As String, _
                                               ByRef ProcessHandle As IntPtr, _
@@ -45,8 +45,7 @@ Public NotInheritable Class WindowsAPIs
         End Try
         C.Input = C.Process.StandardInput.BaseStream
         SyncLock Children
-            NextId += 1
-            ProcessHandle = New IntPtr(NextId)
+            ProcessHandle = C.Process.Handle
             InputHandle = CType(C.Input, FileStream).SafeFileHandle
             OutputHandle = CType(C.Process.StandardOutput.BaseStream, FileStream).SafeFileHandle
             Children(ProcessHandle) = C

@@ -15,11 +15,14 @@ Public Class AudioSubtitleTests
         Assert.True(Settles(Function() Ask("sub_demux") = "0"))
         Assert.Contains("0: eng", Run(Function() F.OSDLabel.Text))
 
+        Run(Sub() F.SFastSyncToolStripMenuItem.PerformClick())
+
         Dim Before As IntPtr = F.ProcessHandle
         Run(Sub() F.RefreshFN())
         Assert.True(WaitFor(Function() F.ProcessHandle <> Before AndAlso CBool(Field("DetailInfoBool"))))
         Assert.True(Run(Function() CType(F.AudioSelectToolStripMenuItem.DropDownItems(1), ToolStripMenuItem).Checked))
-        Assert.True(Settles(Function() Ask("switch_audio") = "1" AndAlso Ask("sub_demux") = "0"))
+        Assert.True(Settles(Function() Ask("switch_audio") = "1" AndAlso Ask("sub_demux") = "0" AndAlso Ask("sub_delay").StartsWith("0.1")))
+        Run(Sub() F.SDefSyncToolStripMenuItem.PerformClick())
         StopPlaying()
     End Sub
 
@@ -58,7 +61,11 @@ Public Class AudioSubtitleTests
                 F.BoldCheckBoxV = False
             End Sub)
 
-        ' The equalizer window: switching it on restarts with the ten bands; a slider sends them.
+        ' The equalizer window: switching it on restarts with the ten bands; a slider sends them
+        ' and the engine's 440 Hz tone, written to a file, gets quieter.
+        Dim Config As String = Path.Combine(Environment.GetEnvironmentVariable("MPLAYER_HOME"), "config")
+        Dim Wav As String = Path.GetTempFileName()
+        File.WriteAllText(Config, "ao=pcm:file=" & Wav & vbLf)
         Dim EQ As LMPlayer.AudioEQForm = Run(Function()
                                                  F.AEQToolStripMenuItem.PerformClick()
                                                  Return LMPlayer.My.MyProject.Forms.AudioEQForm
@@ -71,12 +78,41 @@ Public Class AudioSubtitleTests
             End Sub)
         Assert.True(WaitFor(Function() F.ProcessHandle <> Before AndAlso CBool(Field("ProcessV"))))
         Assert.Contains("equalizer=0:0:6:0:0:0:0:0:0:0", CommandLine())
+        File.WriteAllText(Config, "ao=null" & vbLf)
+        Dim Level = Function(Part As Single()) Math.Sqrt(Part.Average(Function(X) X * X))
+        Dim Written = Function() As Single()
+                          Dim Bytes As Byte() = File.ReadAllBytes(Wav)
+                          Return Enumerable.Range(0, (Bytes.Length - 44) \ 4).Select(Function(I) BitConverter.ToSingle(Bytes, 44 + I * 4)).ToArray()
+                      End Function
+        Assert.True(WaitFor(Function() Written().Length > 24000), "no sound was written")
+        Run(Sub()
+                EQ.EQ4.Value = -12
+                EQ.EQ5.Value = -12
+                GetType(LMPlayer.AudioEQForm).GetMethod("EQ5_Scroll", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(EQ, {EQ.EQ5, EventArgs.Empty})
+            End Sub)
+        Dim Sent As Integer = Written().Length
+        Assert.True(WaitFor(Function() Written().Length > Sent + 48000), "the sound stopped")
+        StopPlaying()
+        Dim Samples As Single() = Written()
+        Assert.InRange(Level(Samples.Skip(Samples.Length - 12000).ToArray()), 0, Level(Samples.Take(12000).ToArray()) / 2)
         Run(Sub()
                 EQ.EQChk.Checked = False
                 EQ.Close()
                 F.EQCHKV = False
-                F.EQ3V = 0
+                F.EQ3V = 0 : F.EQ4V = 0 : F.EQ5V = 0
             End Sub)
+        File.Delete(Wav)
+
+        ' HRTF takes 48 kHz only: a 44.1 kHz track plays through a resample. "Auto Select" lets the
+        ' engine guess a subtitle's encoding.
+        Run(Sub()
+                F.HeadrelatedTransferFunctionHRTFToolStripMenuItem.Checked = True
+                F.EncComboBoxV = "Auto Select"
+            End Sub)
+        Play("next.mkv")
+        Assert.EndsWith("next.mkv", F.FilePathV)
+        Assert.Contains("-subcp enca:ko:cp949", CommandLine())
+        Run(Sub() F.HeadrelatedTransferFunctionHRTFToolStripMenuItem.Checked = False)
         StopPlaying()
     End Sub
 

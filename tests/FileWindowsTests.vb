@@ -18,14 +18,6 @@ Public Class FileWindowsTests
         StopPlaying()
     End Sub
 
-    ''' <summary>Apply ends with the shell's notification, a Windows call that Mono has not.</summary>
-    Private Shared Sub Apply(ByVal Window As LMPlayer.FileConForm)
-        Try
-            Window.ExtensionApplyBTN.PerformClick()
-        Catch ex As DllNotFoundException
-        End Try
-    End Sub
-
     <Fact>
     Public Sub ApplyWritesTheCheckedAssociationsAndRemovesTheOthers()
         Dim Extensions As String() = Nothing
@@ -46,7 +38,7 @@ Public Class FileWindowsTests
                     For Each I As ListViewItem In Window.ExtensionListView.Items
                         I.Checked = I.Text = ".mkv"
                     Next
-                    Apply(Window)
+                    Window.ExtensionApplyBTN.PerformClick()
                 End Sub)
             Assert.Equal("LMPlayer.mkv", Root.OpenSubKey(".mkv").GetValue(""))
             Assert.EndsWith(" ""%l"" ", CStr(Root.OpenSubKey("LMPlayer.mkv\shell\open\command").GetValue("")))
@@ -54,7 +46,7 @@ Public Class FileWindowsTests
             Assert.Null(Root.OpenSubKey("LMPlayer.avi"))
             Run(Sub()
                     Window.ExtensionListView.Items(6).Checked = False
-                    Apply(Window)
+                    Window.ExtensionApplyBTN.PerformClick()
                 End Sub)
             Assert.Null(Root.OpenSubKey("LMPlayer.mkv"))
         Finally

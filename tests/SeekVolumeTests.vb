@@ -33,6 +33,11 @@ Public Class SeekVolumeTests
         Dim F As LMPlayer.MainForm = MainWindow()
         Run(Sub() F.FastSpeedToolStripMenuItem.PerformClick())
         Assert.True(Settles(Function() Ask("speed").StartsWith("1.1")))
+        ' A restart that applies options keeps the speed.
+        Dim Before As IntPtr = F.ProcessHandle
+        Run(Sub() F.RefreshFN())
+        Assert.True(WaitFor(Function() F.ProcessHandle <> Before AndAlso CBool(Field("ProcessV"))))
+        Assert.True(Settles(Function() Ask("speed").StartsWith("1.1")))
         Run(Sub() F.SlowSpeedToolStripMenuItem.PerformClick())
         Run(Sub() F.SlowSpeedToolStripMenuItem.PerformClick())
         Assert.True(Settles(Function() Ask("speed").StartsWith("0.9")))
@@ -48,8 +53,11 @@ Public Class SeekVolumeTests
 
         Run(Sub() F.MuteToolStripMenuItem.PerformClick())
         Assert.True(Settles(Function() Ask("mute") = "yes"))
+        ' A new level while muted keeps the engine muted, and is heard once mute is off.
+        Run(Sub() F.VolumeUpToolStripMenuItem.PerformClick())
+        Assert.Equal("yes", Ask("mute"))
         Run(Sub() F.MuteToolStripMenuItem.PerformClick())
-        Assert.True(Settles(Function() Ask("mute") = "no"))
+        Assert.True(Settles(Function() Ask("mute") = "no" AndAlso Ask("volume").StartsWith("55")))
         StopPlaying()
     End Sub
 

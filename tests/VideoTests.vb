@@ -63,6 +63,11 @@ Public Class VideoTests
 
         Run(Sub() F.DoubleSizeToolStripMenuItem.PerformClick())
         Assert.Equal(New Size(640, 480), Run(Function() F.VideoWindowOutPanel.Size))
+        ' A restart that applies options keeps the window's size.
+        Restart(Function() F.flipToolStripMenuItem)
+        Assert.True(WaitFor(Function() Not F.PlayTaskTimer.Enabled))
+        Assert.Equal(New Size(640, 480), Run(Function() F.VideoWindowOutPanel.Size))
+        Run(Sub() F.flipToolStripMenuItem.Checked = False)
 
         Run(Sub() F.VSPToolStripMenuItem.PerformClick())
         Assert.Equal(New Rectangle(-5, -5, 650, 490), Run(Function() F.DMVideoWindow.Bounds))
@@ -93,6 +98,14 @@ Public Class VideoTests
         Run(Sub() F.OffTopMostToolStripMenuItem.PerformClick())
         Assert.True(WaitFor(Function() Not F.TopMost))
         Run(Sub() F.PlayTopMostToolStripMenuItem.PerformClick())
+
+        Run(Sub() F.PlayStartOriginSizePlayToolStripMenuItem.PerformClick())
+        Assert.False(F.PlayStartOriginSizePlayToolStripMenuItem.Checked)
+        Run(Sub() F.PlayStartOriginSizePlayToolStripMenuItem.PerformClick())
+        ' The process priority: here only the menu's check changes.
+        Run(Sub() F.PNormalToolStripMenuItem.PerformClick())
+        Assert.True(F.PNormalToolStripMenuItem.Checked AndAlso Not F.PHighToolStripMenuItem.Checked)
+        Run(Sub() F.PHighToolStripMenuItem.PerformClick())
         StopPlaying()
     End Sub
 
