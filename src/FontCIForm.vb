@@ -56,6 +56,7 @@ Public Class FontCIForm
     ''' normal and idle priority classes. With no menu item checked, both processes stay at normal.
     ''' </summary>
     Private Sub FontCIForm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        If Environment.OSVersion.Platform <> PlatformID.Win32NT Then Exit Sub
 
         If MainForm.PRealtimeToolStripMenuItem.Checked = True Then
             If MainForm.GetCurrentProcess <> Nothing Then
@@ -127,6 +128,7 @@ Public Class FontCIForm
     ''' FormClosed restores the chosen level.
     ''' </summary>
     Private Sub FontCIForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If Environment.OSVersion.Platform <> PlatformID.Win32NT Then Exit Sub
         If MainForm.GetCurrentProcess <> Nothing Then
             MainForm.SetPriorityClass(MainForm.GetCurrentProcess, 32)
         End If

@@ -27,7 +27,7 @@ Partial Public Class MainForm
 
             ' Font-scan messages go to FontCIForm and the main window is hidden. The first other
             ' message closes that form with CloseOK set and shows the main window again.
-            If InStr(MsgV, "Scanning file", CompareMethod.Text) And InStr(MsgV, ":/WINDOWS/fonts/", CompareMethod.Text) Then
+            If InStr(MsgV, "Scanning file", CompareMethod.Text) > 0 AndAlso InStr(MsgV, ":/WINDOWS/fonts/", CompareMethod.Text) > 0 Then
                 If FontCIForm.Visible = False Then FontCIForm.Show()
                 FontCIForm.InfoTextBox.AppendText(MsgV)
                 Me.Hide()

@@ -58,4 +58,19 @@ Public Class FileWindowsTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub FontScanOutputShowsTheFontCacheWindowUntilOtherOutput()
+        Play("movie.mkv")
+        Dim F As LMPlayer.MainForm = MainWindow()
+        Dim Scan As LMPlayer.FontCIForm = Run(Function()
+                                                  GetType(LMPlayer.MainForm).GetMethod("WriteToOutputBox", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic) _
+                                                      .Invoke(F, {"Scanning file C:/WINDOWS/fonts/arial.ttf" & vbLf})
+                                                  Return LMPlayer.My.MyProject.Forms.FontCIForm
+                                              End Function)
+        Assert.True(Run(Function() Scan.Visible AndAlso Not F.Visible))
+        Assert.Contains("arial.ttf", Run(Function() Scan.InfoTextBox.Text))
+        Assert.True(WaitFor(Function() Scan.IsDisposed AndAlso F.Visible, 10), "the engine's next output did not close the font window")
+        StopPlaying()
+    End Sub
+
 End Class
