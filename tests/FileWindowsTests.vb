@@ -62,13 +62,15 @@ Public Class FileWindowsTests
     Public Sub FontScanOutputShowsTheFontCacheWindowUntilOtherOutput()
         Play("movie.mkv")
         Dim F As LMPlayer.MainForm = MainWindow()
-        Dim Scan As LMPlayer.FontCIForm = Run(Function()
-                                                  GetType(LMPlayer.MainForm).GetMethod("WriteToOutputBox", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic) _
-                                                      .Invoke(F, {"Scanning file C:/WINDOWS/fonts/arial.ttf" & vbLf})
-                                                  Return LMPlayer.My.MyProject.Forms.FontCIForm
-                                              End Function)
-        Assert.True(Run(Function() Scan.Visible AndAlso Not F.Visible))
-        Assert.Contains("arial.ttf", Run(Function() Scan.InfoTextBox.Text))
+        Dim Scan As LMPlayer.FontCIForm = Nothing
+        ' Read at once: the engine's next status line closes the window again.
+        Dim Shown As String = Run(Function()
+                                      GetType(LMPlayer.MainForm).GetMethod("WriteToOutputBox", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic) _
+                                          .Invoke(F, {"Scanning file C:/WINDOWS/fonts/arial.ttf" & vbLf})
+                                      Scan = LMPlayer.My.MyProject.Forms.FontCIForm
+                                      Return Scan.Visible & " " & F.Visible & " " & Scan.InfoTextBox.Text
+                                  End Function)
+        Assert.StartsWith("True False Scanning file C:/WINDOWS/fonts/arial.ttf", Shown)
         Assert.True(WaitFor(Function() Scan.IsDisposed AndAlso F.Visible, 10), "the engine's next output did not close the font window")
         StopPlaying()
     End Sub
