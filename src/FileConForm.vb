@@ -11,34 +11,41 @@ Public Class FileConForm
 
     ''' <summary>
     ''' Associates an extension with a ProgID. The extension key's default value names the ProgID,
-    ''' and the ProgID's "open" and "play" verbs both run this executable with "%l", the long file
-    ''' name. Extension3 is the label of the "play" verb. On Error Resume Next skips any failed
-    ''' write, such as one without write access, and goes on to the next.
+    ''' and the ProgID's "open" and "play" verbs both run this executable, its path in quotes, with
+    ''' "%l", the long file name. Extension3 is the label of the "play" verb. On Error Resume Next
+    ''' skips any failed write, such as one without write access, and goes on to the next.
     ''' </summary>
     Private Sub RegCreate(ByVal Extension, ByVal Extension2, ByVal Extension3, ByVal IconPath)
         On Error Resume Next
         Dim Reg As Microsoft.Win32.RegistryKey
         Reg = Microsoft.Win32.Registry.ClassesRoot.CreateSubKey(Extension)
         Reg.SetValue("", Extension2)
+        Reg.Close()
         Reg = Registry.ClassesRoot.CreateSubKey(Extension2 & "\shell\open\command")
-        Reg.SetValue("", Application.ExecutablePath & " ""%l"" ")
+        Reg.SetValue("", """" & Application.ExecutablePath & """ ""%l"" ")
+        Reg.Close()
         Reg = Registry.ClassesRoot.CreateSubKey(Extension2 & "\shell\play")
         Reg.SetValue("", Extension3)
+        Reg.Close()
         Reg = Registry.ClassesRoot.CreateSubKey(Extension2 & "\shell\play\command")
-        Reg.SetValue("", Application.ExecutablePath & " ""%l"" ")
+        Reg.SetValue("", """" & Application.ExecutablePath & """ ""%l"" ")
+        Reg.Close()
         Reg = Registry.ClassesRoot.CreateSubKey(Extension2 & "\DefaultIcon")
         Reg.SetValue("", IconPath)
+        Reg.Close()
     End Sub
 
     ''' <summary>
     ''' The extension key is kept, and created if it is missing. Only its default value goes, and
-    ''' the ProgID tree goes whole. Errors are ignored, for example when the tree is already gone.
+    ''' only while it names this player's ProgID; the ProgID tree goes whole. Errors are ignored,
+    ''' for example when the tree is already gone.
     ''' </summary>
     Private Sub RegDelete(ByVal Extension, ByVal Extension2)
         On Error Resume Next
         Dim RegMain As Microsoft.Win32.RegistryKey
         RegMain = Microsoft.Win32.Registry.ClassesRoot.CreateSubKey(Extension)
-        RegMain.DeleteValue("")
+        If RegMain.GetValue("") = Extension2 Then RegMain.DeleteValue("")
+        RegMain.Close()
         Microsoft.Win32.Registry.ClassesRoot.DeleteSubKeyTree(Extension2)
     End Sub
     Private Sub CloseButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseButton.Click
@@ -161,6 +168,7 @@ Public Class FileConForm
                 Else
                     ExtensionListView.Items(i).Checked = 0
                 End If
+                RegMain.Close()
             Catch ex As Exception
                 ExtensionListView.Items(i).Checked = 0
             Finally
@@ -194,7 +202,7 @@ Public Class FileConForm
 
         Dim TmpString As String
         ' Every unchecked item goes through RegDelete. That clears the extension's default value
-        ' whatever it holds, not only this player's ProgID.
+        ' only when it holds this player's ProgID.
         For i = 0 To ExtensionListView.Items.Count - 1
             TmpString = ExtensionListView.Items(i).SubItems(0).Text
 

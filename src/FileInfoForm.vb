@@ -13,11 +13,12 @@ Public Class FileInfoForm
             Dim InfoText As String
             ' An empty result means the DLL version is not compatible. Otherwise the version line
             ' and a blank line head the report.
-            InfoText = MI.Option_("Info_Version", "0.7.0.0;MediaInfoDLL_Example_MSVB;0.7.0.0") + vbCrLf + vbCrLf
+            InfoText = MI.Option_("Info_Version", "0.7.0.0;MediaInfoDLL_Example_MSVB;0.7.0.0")
             If (InfoText.Length = 0) Then
                 FileInfoTextBox.Text = "MediaInfo.Dll: this version of the DLL is not compatible"
                 Exit Sub
             End If
+            InfoText = InfoText + vbCrLf + vbCrLf
             If MainForm.FilePathV = "" Then
                 Me.Text = capstr
             Else

@@ -3,8 +3,8 @@ Public Class FontCIForm
     Private Const HTCAPTION As Integer = 2
     Private Const WM_NCLBUTTONDOWN As Integer = &HA1
 
-    Private Declare Function ReleaseCapture Lib "user32" () As Long
-    Private Declare Function SendMessage Lib "user32" Alias "SendMessageW" (ByVal hwnd As Integer, ByVal uMgs As Integer, ByVal wParam As Long, ByVal lParam As Long) As Long
+    Private Declare Function ReleaseCapture Lib "user32" () As Integer
+    Private Declare Function SendMessage Lib "user32" Alias "SendMessageW" (ByVal hwnd As IntPtr, ByVal uMgs As Integer, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
 
     Private PT As Integer = 0
 

@@ -166,11 +166,11 @@ Partial Public Class MainForm
                 If Not MsgStatus OrElse available <= 0 Then
                     Exit While
                 End If
-                outBuf = New Byte(available) {}
+                outBuf = New Byte(available - 1) {}
                 If Not WindowsAPIs.ReadFile(OutputHandle, outBuf, CType(outBuf.Length, UInteger), gotRead, 0) Then
                     Exit While
                 End If
-                WriteToOutputBox(Encoding.GetEncoding(0).GetString(outBuf))
+                WriteToOutputBox(Encoding.GetEncoding(0).GetString(outBuf, 0, gotRead))
                 Application.DoEvents()
             End While
 
@@ -364,7 +364,7 @@ Partial Public Class MainForm
         End If
 
         'バイナリオープン
-        b = New BinaryReader(New FileStream(PATHV, FileMode.Open))
+        b = New BinaryReader(New FileStream(PATHV, FileMode.Open, FileAccess.Read))
         '先頭４バイト読み込む
         Do
             ' Read errors past the end of a short file are swallowed, so EncLabel may hold fewer
@@ -384,7 +384,7 @@ Partial Public Class MainForm
             ' being tested, an empty field or a missing index throws, and the Catch returns "".
             If Split(EncLabel, " ")(0) = 254 And Split(EncLabel, " ")(1) = 255 Then
                 Return "UTF-16BE"
-            ElseIf Split(EncLabel, " ")(0) = 255 And Split(EncLabel, " ")(1) = 254 Then
+            ElseIf Split(EncLabel, " ")(0) = 255 And Split(EncLabel, " ")(1) = 254 And Not EncLabel.StartsWith("255 254 0 0 ") Then
                 Return "UTF-16LE"
             ElseIf Split(EncLabel, " ")(0) = 247 And Split(EncLabel, " ")(1) = 100 And Split(EncLabel, " ")(2) = 76 Then
                 Return "UTF-1"

@@ -358,9 +358,7 @@ Partial Public Class MainForm
                     If Not (x + 1 > L.Items.Count - 1) Then
                         ' The engine process is touched only when OpenVL is set.
                         If OpenVL Then
-                            If WindowsAPIs.TerminateProcess(ProcessHandle, 0) Then
-                                MsgSend("pausing_keep_force volume 0 1 ") : WindowsAPIs.TerminateProcess(ProcessHandle, 0)
-                            End If
+                            MsgSend("pausing_keep_force volume 0 1 ") : WindowsAPIs.TerminateProcess(ProcessHandle, 0)
                         End If
                     End If
                 End If
@@ -387,10 +385,7 @@ Partial Public Class MainForm
                     ' nothing happens.
                     If Not (x - 1 < 0) Then
                         If OpenVL Then
-                            If WindowsAPIs.TerminateProcess(ProcessHandle, 0) Then
-                                MsgSend("pausing_keep_force volume 0 1 ") : WindowsAPIs.TerminateProcess(ProcessHandle, 0)
-
-                            End If
+                            MsgSend("pausing_keep_force volume 0 1 ") : WindowsAPIs.TerminateProcess(ProcessHandle, 0)
                         End If
                         ' Raised whenever a previous item exists, even when OpenVL is false.
                         PrevListSignBool = True

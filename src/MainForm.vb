@@ -31,16 +31,16 @@ Partial Public Class MainForm
     ''' When this is used for window dragging, call it before SendMessage. While a control still
     ''' holds the mouse capture, the caption-style button press may not start the system move loop.
     ''' </summary>
-    Private Declare Function ReleaseCapture Lib "user32" () As Long
+    Private Declare Function ReleaseCapture Lib "user32" () As Integer
     ''' <summary>
     ''' user32 exports only SendMessageA and SendMessageW, because SendMessage alone is a C header
     ''' macro. The Alias pins the Unicode entry point.
     ''' </summary>
     Private Declare Function SendMessage Lib "user32" _
-        Alias "SendMessageW" (ByVal hwnd As Integer, _
+        Alias "SendMessageW" (ByVal hwnd As IntPtr, _
                              ByVal uMgs As Integer, _
-                             ByVal wParam As Long, _
-                             ByVal lParam As Long) As Long
+                             ByVal wParam As IntPtr, _
+                             ByVal lParam As IntPtr) As IntPtr
     ''' <summary>
     ''' Passing -1 for both sizes asks Windows to trim the working set. Trimmed pages are moved out,
     ''' not freed, and they fault back in on their next access.

@@ -158,6 +158,10 @@ Public Class AudioSubtitleTests
         Assert.Equal("UTF-16LE", Check({&HFF, &HFE, &H31, 0}))
         Assert.Equal("UTF-16BE", Check({&HFE, &HFF, 0, &H31}))
         Assert.Equal("", Check({&H31, &H32, &H33, &H34}))
+        ' A file another program holds open for reading only.
+        Using Held As New FileStream(Sample, FileMode.Open, FileAccess.Read, FileShare.Read)
+            Assert.Equal("", F.UTFCHKFN(Sample))
+        End Using
         File.Delete(Sample)
         Assert.Equal("NotFound", F.UTFCHKFN(Sample))
         ' ASS colours are &HAABBGGRR.

@@ -34,6 +34,7 @@ Public Class FileWindowsTests
             Kept(E) = If(Key Is Nothing, Nothing, Key.GetValue(""))
         Next
         Try
+            Root.CreateSubKey(".avi").SetValue("", "Other.avi")
             Run(Sub()
                     For Each I As ListViewItem In Window.ExtensionListView.Items
                         I.Checked = I.Text = ".mkv"
@@ -41,14 +42,16 @@ Public Class FileWindowsTests
                     Window.ExtensionApplyBTN.PerformClick()
                 End Sub)
             Assert.Equal("LMPlayer.mkv", Root.OpenSubKey(".mkv").GetValue(""))
-            Assert.EndsWith(" ""%l"" ", CStr(Root.OpenSubKey("LMPlayer.mkv\shell\open\command").GetValue("")))
-            Assert.Null(Root.OpenSubKey(".avi").GetValue(""))
+            Assert.Equal("""" & Application.ExecutablePath & """ ""%l"" ", Root.OpenSubKey("LMPlayer.mkv\shell\open\command").GetValue(""))
+            ' Another program's association stays.
+            Assert.Equal("Other.avi", Root.OpenSubKey(".avi").GetValue(""))
             Assert.Null(Root.OpenSubKey("LMPlayer.avi"))
             Run(Sub()
                     Window.ExtensionListView.Items(6).Checked = False
                     Window.ExtensionApplyBTN.PerformClick()
                 End Sub)
             Assert.Null(Root.OpenSubKey("LMPlayer.mkv"))
+            Assert.Null(Root.OpenSubKey(".mkv").GetValue(""))
         Finally
             Run(Sub() Window.Close())
             For Each E As String In Extensions
