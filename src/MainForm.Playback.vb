@@ -82,7 +82,7 @@ Partial Public Class MainForm
 
     ''' <summary>
     ''' Applies the chosen language file to the main window: its font, the texts of the menu items
-    ''' and buttons (key "MainForm" + control name) and the strings of MainForm.2.vb (keyed by
+    ''' and buttons (key "MainForm" + control name) and the strings of MainForm.Fields.vb (keyed by
     ''' their own names). Auto-select brings the built-in texts back.
     ''' </summary>
     Private Sub MAINLANGLOAD()
