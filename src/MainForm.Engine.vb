@@ -40,59 +40,59 @@ Partial Public Class MainForm
                 End If
             End If
 
-            Dim MJisRunning As Long = 1L
-            Dim MJRunningStr As String = ""
-            Dim GETTYPESTR As String = ""
+            Dim StatusEnd As Long = 1L
+            Dim StatusLine As String = ""
+            Dim StatusMarker As String = ""
             ' InStrRev finds the last status line in the chunk, so only the newest position is
             ' parsed. "A:" is tested first, so a line carrying both markers takes the audio time.
             If InStrRev(MsgV, "A:") Then
                 Dim ps As Long = InStrRev(MsgV, "A:")
                 If InStr(ps, MsgV, vbCr, CompareMethod.Text) Then
-                    MJisRunning = InStr(ps, MsgV, vbCr, CompareMethod.Text) + 1
+                    StatusEnd = InStr(ps, MsgV, vbCr, CompareMethod.Text) + 1
                     ' Takes the text from the marker up to, but not including, the next CR.
                     ' Without a following CR nothing is parsed.
-                    MJRunningStr = Mid(MsgV, ps, MJisRunning - ps - 1)
-                    GETTYPESTR = "A:"
+                    StatusLine = Mid(MsgV, ps, StatusEnd - ps - 1)
+                    StatusMarker = "A:"
                 End If
             ElseIf InStrRev(MsgV, "V:") Then
                 Dim ps As Long = InStrRev(MsgV, "V:")
                 If InStr(ps, MsgV, vbCr, CompareMethod.Text) Then
-                    MJisRunning = InStr(ps, MsgV, vbCr, CompareMethod.Text) + 1
-                    MJRunningStr = Mid(MsgV, ps, MJisRunning - ps - 1)
-                    GETTYPESTR = "V:"
+                    StatusEnd = InStr(ps, MsgV, vbCr, CompareMethod.Text) + 1
+                    StatusLine = Mid(MsgV, ps, StatusEnd - ps - 1)
+                    StatusMarker = "V:"
                 End If
             Else
-                MJisRunning = MJisRunning + 1
+                StatusEnd = StatusEnd + 1
             End If
-            If MJRunningStr <> "" Then
+            If StatusLine <> "" Then
                 Try
                     ' First space-separated token after the marker, e.g. "A:  12.3 V: 12.3" gives
                     ' "12.3".
-                    Dim HMSStr As String = Split(LTrim(Mid(MJRunningStr, InStrRev(MJRunningStr, GETTYPESTR) + Len(GETTYPESTR))), " ")(0)
+                    Dim HMSStr As String = Split(LTrim(Mid(StatusLine, InStrRev(StatusLine, StatusMarker) + Len(StatusMarker))), " ")(0)
                     If SEEKSTA = False Then
                         ' Shown time is the reported position minus the start offset in
                         ' IntTimeTXT. It is not updated while SEEKSTA is set.
                         NowTimeSec.Text = Val(HMSStr) - Val(IntTimeTXT)
                     End If
-                    MPlayerLogForm.OutputBox3.Text = LTrim(RTrim(Replace(MJRunningStr, vbCr, Nothing)))
+                    MPlayerLogForm.OutputBox3.Text = LTrim(RTrim(Replace(StatusLine, vbCr, Nothing)))
 
                     If GETPP.Enabled Then
-                        Dim MJisRunningPP As Long = 1L
-                        Dim MJRunningStrPP As String = ""
+                        Dim AnswerEnd As Long = 1L
+                        Dim AnswerLine As String = ""
                         If InStrRev(MsgV, "ANS_PERCENT_POSITION=") Then
                             Dim ps As Long = InStrRev(MsgV, "ANS_PERCENT_POSITION=")
                             If InStr(ps, MsgV, vbCr, CompareMethod.Text) Then
-                                MJisRunningPP = InStr(ps, MsgV, vbCr, CompareMethod.Text) + 1
-                                MJRunningStrPP = Mid(MsgV, ps, MJisRunningPP - ps - 1)
+                                AnswerEnd = InStr(ps, MsgV, vbCr, CompareMethod.Text) + 1
+                                AnswerLine = Mid(MsgV, ps, AnswerEnd - ps - 1)
                             End If
                         Else
-                            MJisRunningPP = MJisRunningPP + 1
+                            AnswerEnd = AnswerEnd + 1
                         End If
-                        If MJRunningStrPP <> "" Then
+                        If AnswerLine <> "" Then
                             ' 21 is the length of "ANS_PERCENT_POSITION=", so GETPPV keeps only
                             ' the number after it.
-                            GETPPV = Mid(MJRunningStrPP, InStrRev(MJRunningStrPP, "ANS_PERCENT_POSITION=") + 21)
-                            MsgV = Replace(MsgV, MJRunningStrPP, Chr(0))
+                            GETPPV = Mid(AnswerLine, InStrRev(AnswerLine, "ANS_PERCENT_POSITION=") + 21)
+                            MsgV = Replace(MsgV, AnswerLine, Chr(0))
                         End If
                     End If
 
@@ -312,12 +312,11 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Public Function ColorToHEX(ByVal PanelName As String, ByVal AlphaV As Integer)
+    Public Function ColorToHEX(ByVal Argb As String, ByVal AlphaV As Integer)
         Dim Alpha As String = "FF"
         Dim RC As String = "FF"
         Dim BC As String = "FF"
         Dim GC As String = "FF"
-        Dim HEXC As String
 
         ''透過度の変換
         If Len(Hex(AlphaV)) = 1 Then
@@ -328,25 +327,24 @@ Partial Public Class MainForm
 
         ''3.色のRGB
         'Hexにする
-        If Len(Hex(Color.FromArgb(PanelName).R.ToString())) = 1 Then
-            RC = "0" & Hex(Color.FromArgb(PanelName).R.ToString())
+        If Len(Hex(Color.FromArgb(Argb).R)) = 1 Then
+            RC = "0" & Hex(Color.FromArgb(Argb).R)
         Else
-            RC = Hex(Color.FromArgb(PanelName).R.ToString())
+            RC = Hex(Color.FromArgb(Argb).R)
         End If
-        If Len(Hex(Color.FromArgb(PanelName).G.ToString())) = 1 Then
-            GC = "0" & Hex(Color.FromArgb(PanelName).G.ToString())
+        If Len(Hex(Color.FromArgb(Argb).G)) = 1 Then
+            GC = "0" & Hex(Color.FromArgb(Argb).G)
         Else
-            GC = Hex(Color.FromArgb(PanelName).G.ToString())
+            GC = Hex(Color.FromArgb(Argb).G)
         End If
-        If Len(Hex(Color.FromArgb(PanelName).B.ToString())) = 1 Then
-            BC = "0" & Hex(Color.FromArgb(PanelName).B.ToString())
+        If Len(Hex(Color.FromArgb(Argb).B)) = 1 Then
+            BC = "0" & Hex(Color.FromArgb(Argb).B)
         Else
-            BC = Hex(Color.FromArgb(PanelName).B.ToString())
+            BC = Hex(Color.FromArgb(Argb).B)
         End If
 
         ' Order is alpha, then blue, green, red, e.g. AlphaV 128 with pure red gives "&H800000FF".
-        HEXC = CStr("&H") & CStr(Alpha) & CStr(BC) & CStr(GC) & CStr(RC)
-        ColorToHEX = HEXC
+        ColorToHEX = "&H" & Alpha & BC & GC & RC
 
     End Function
 

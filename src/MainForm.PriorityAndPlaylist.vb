@@ -78,7 +78,7 @@ Partial Public Class MainForm
         SubtitleForm.Show(Me)
     End Sub
 
-    Private Sub MPlayer로그ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MPlayerLogToolStripMenuItem.Click
+    Private Sub MPlayerLogToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MPlayerLogToolStripMenuItem.Click
         If MPlayerLogForm.Visible Then Exit Sub
         ' The log window hides instead of closing, so the same instance is shown again with its
         ' text kept.
