@@ -4,7 +4,7 @@ Public Class FontCIForm
     Private Const WM_NCLBUTTONDOWN As Integer = &HA1
 
     Private Declare Function ReleaseCapture Lib "user32" () As Integer
-    Private Declare Function SendMessage Lib "user32" Alias "SendMessageW" (ByVal hwnd As IntPtr, ByVal uMgs As Integer, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
+    Private Declare Function SendMessage Lib "user32" Alias "SendMessageW" (ByVal hwnd As IntPtr, ByVal uMsg As Integer, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
 
     Private PT As Integer = 0
 

@@ -311,8 +311,8 @@ Partial Public Class MainForm
     Private Sub SyncSlowToolStripMenuItem_Click(sender As System.Object,  e As System.EventArgs) Handles SyncSlowToolStripMenuItem.Click
         audio_delayV = audio_delayV - 0.1
         ' Format returns a string that is converted back on assignment, which rounds the total to
-        ' one decimal. Without it, repeated 0.1 steps drift, for example 0.1 + 0.1 + 0.1 gives
-        ' 0.30000000000000004 rather than 0.3.
+        ' one decimal. Without it, repeated 0.1 steps drift, for example eight steps from 0 give
+        ' 0.8000001 rather than 0.8.
         audio_delayV = Format(audio_delayV, "0.0")
 		MsgSend("pausing_keep_force audio_delay " & audio_delayV & " 1 ")
 		SyncS_OSD()
@@ -433,16 +433,16 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub SDefSyncToolStripMenuItem_Click(sender As System.Object,  e As System.EventArgs) Handles SDefSyncToolStripMenuItem.Click
-        ' Reset clears only the user offset, so the value sent is still -IntTimeTXT or
-        ' +IntTimeTXT, not zero.
+        ' Reset clears only the user offset, so the value sent is still -StartTimeOffset or
+        ' +StartTimeOffset, not zero.
         sub_delayV = 0
         If submode = "ass" Then
-            ' The value sent combines sub_delayV with IntTimeTXT: it is subtracted in "ass" mode
-            ' and added otherwise. For example, sub_delayV 0.2 with IntTimeTXT 1 sends -0.8 in
+            ' The value sent combines sub_delayV with StartTimeOffset: it is subtracted in "ass" mode
+            ' and added otherwise. For example, sub_delayV 0.2 with StartTimeOffset 1 sends -0.8 in
             ' "ass" mode and 1.2 otherwise.
-            MsgSend("pausing_keep_force sub_delay " & sub_delayV - IntTimeTXT & " 1 ")
+            MsgSend("pausing_keep_force sub_delay " & sub_delayV - StartTimeOffset & " 1 ")
         Else
-            MsgSend("pausing_keep_force sub_delay " & sub_delayV + IntTimeTXT & " 1 ")
+            MsgSend("pausing_keep_force sub_delay " & sub_delayV + StartTimeOffset & " 1 ")
         End If
 		SSync_OSD()
     End Sub
@@ -452,9 +452,9 @@ Partial Public Class MainForm
         ' rounds it, to one decimal.
         sub_delayV = sub_delayV - 0.1
         If submode = "ass" Then
-            MsgSend("pausing_keep_force sub_delay " & sub_delayV - IntTimeTXT & " 1 ")
+            MsgSend("pausing_keep_force sub_delay " & sub_delayV - StartTimeOffset & " 1 ")
         Else
-            MsgSend("pausing_keep_force sub_delay " & sub_delayV + IntTimeTXT & " 1 ")
+            MsgSend("pausing_keep_force sub_delay " & sub_delayV + StartTimeOffset & " 1 ")
         End If
         SSyncS_OSD()
     End Sub
@@ -462,9 +462,9 @@ Partial Public Class MainForm
     Private Sub SFastSyncToolStripMenuItem_Click(sender As System.Object,  e As System.EventArgs) Handles SFastSyncToolStripMenuItem.Click
         sub_delayV = sub_delayV + 0.1
         If submode = "ass" Then
-            MsgSend("pausing_keep_force sub_delay " & sub_delayV - IntTimeTXT & " 1 ")
+            MsgSend("pausing_keep_force sub_delay " & sub_delayV - StartTimeOffset & " 1 ")
         Else
-            MsgSend("pausing_keep_force sub_delay " & sub_delayV + IntTimeTXT & " 1 ")
+            MsgSend("pausing_keep_force sub_delay " & sub_delayV + StartTimeOffset & " 1 ")
         End If
         SSyncF_OSD()
     End Sub
@@ -489,23 +489,23 @@ Partial Public Class MainForm
 		If submode = "ass" Then
 			' The notice must test the same combined value that the handlers sent, so the same
 			' sign rule for "ass" mode is repeated here.
-			If Format(sub_delayV - IntTimeTXT, "0.0") > 0 Then
-				OSDLabel.Text = MainFormSSyncFOSD & " " & MainFormGS & Replace(Format(sub_delayV - IntTimeTXT, "0.0"), "-", "") & " " & MainFormSyncFast & MainFormGE
+			If Format(sub_delayV - StartTimeOffset, "0.0") > 0 Then
+				OSDLabel.Text = MainFormSSyncFOSD & " " & MainFormGS & Replace(Format(sub_delayV - StartTimeOffset, "0.0"), "-", "") & " " & MainFormSyncFast & MainFormGE
 			End If
-			If Format(sub_delayV - IntTimeTXT, "0.0") < 0 Then
-				OSDLabel.Text = MainFormSSyncFOSD & " " & MainFormGS & Replace(Format(sub_delayV - IntTimeTXT, "0.0"), "-", "") & " " & MainFormSyncSlow & MainFormGE
+			If Format(sub_delayV - StartTimeOffset, "0.0") < 0 Then
+				OSDLabel.Text = MainFormSSyncFOSD & " " & MainFormGS & Replace(Format(sub_delayV - StartTimeOffset, "0.0"), "-", "") & " " & MainFormSyncSlow & MainFormGE
 			End If
-			If Format(sub_delayV - IntTimeTXT, "0.0") = 0 Then
+			If Format(sub_delayV - StartTimeOffset, "0.0") = 0 Then
 				OSDLabel.Text = MainFormSSyncDOSD
 			End If
 		Else
-			If Format(sub_delayV + IntTimeTXT, "0.0") > 0 Then
-				OSDLabel.Text = MainFormSSyncFOSD & " " & MainFormGS & Replace(Format(sub_delayV + IntTimeTXT, "0.0"), "-", "") & " " & MainFormSyncFast & MainFormGE
+			If Format(sub_delayV + StartTimeOffset, "0.0") > 0 Then
+				OSDLabel.Text = MainFormSSyncFOSD & " " & MainFormGS & Replace(Format(sub_delayV + StartTimeOffset, "0.0"), "-", "") & " " & MainFormSyncFast & MainFormGE
 			End If
-			If Format(sub_delayV + IntTimeTXT, "0.0") < 0 Then
-				OSDLabel.Text = MainFormSSyncFOSD & " " & MainFormGS & Replace(Format(sub_delayV + IntTimeTXT, "0.0"), "-", "") & " " & MainFormSyncSlow & MainFormGE
+			If Format(sub_delayV + StartTimeOffset, "0.0") < 0 Then
+				OSDLabel.Text = MainFormSSyncFOSD & " " & MainFormGS & Replace(Format(sub_delayV + StartTimeOffset, "0.0"), "-", "") & " " & MainFormSyncSlow & MainFormGE
 			End If
-			If Format(sub_delayV + IntTimeTXT, "0.0") = 0 Then
+			If Format(sub_delayV + StartTimeOffset, "0.0") = 0 Then
 				OSDLabel.Text = MainFormSSyncDOSD
 			End If
 		End If
@@ -520,23 +520,23 @@ Partial Public Class MainForm
 		End If
 		LTimer.Enabled = False
 		If submode = "ass" Then
-			If Format(sub_delayV - IntTimeTXT, "0.0") > 0 Then
-				OSDLabel.Text = MainFormSSyncSOSD & " " & MainFormGS & Replace(Format(sub_delayV - IntTimeTXT, "0.0"), "-", "") & " " & MainFormSyncFast & MainFormGE
+			If Format(sub_delayV - StartTimeOffset, "0.0") > 0 Then
+				OSDLabel.Text = MainFormSSyncSOSD & " " & MainFormGS & Replace(Format(sub_delayV - StartTimeOffset, "0.0"), "-", "") & " " & MainFormSyncFast & MainFormGE
 			End If
-			If Format(sub_delayV - IntTimeTXT, "0.0") < 0 Then
-				OSDLabel.Text = MainFormSSyncSOSD & " " & MainFormGS & Replace(Format(sub_delayV - IntTimeTXT, "0.0"), "-", "") & " " & MainFormSyncSlow & MainFormGE
+			If Format(sub_delayV - StartTimeOffset, "0.0") < 0 Then
+				OSDLabel.Text = MainFormSSyncSOSD & " " & MainFormGS & Replace(Format(sub_delayV - StartTimeOffset, "0.0"), "-", "") & " " & MainFormSyncSlow & MainFormGE
 			End If
-			If Format(sub_delayV - IntTimeTXT, "0.0") = 0 Then
+			If Format(sub_delayV - StartTimeOffset, "0.0") = 0 Then
 				OSDLabel.Text = MainFormSSyncDOSD
 			End If
 		Else
-			If Format(sub_delayV + IntTimeTXT, "0.0") > 0 Then
-				OSDLabel.Text = MainFormSSyncSOSD & " " & MainFormGS & Replace(Format(sub_delayV + IntTimeTXT, "0.0"), "-", "") & " " & MainFormSyncFast & MainFormGE
+			If Format(sub_delayV + StartTimeOffset, "0.0") > 0 Then
+				OSDLabel.Text = MainFormSSyncSOSD & " " & MainFormGS & Replace(Format(sub_delayV + StartTimeOffset, "0.0"), "-", "") & " " & MainFormSyncFast & MainFormGE
 			End If
-			If Format(sub_delayV + IntTimeTXT, "0.0") < 0 Then
-				OSDLabel.Text = MainFormSSyncSOSD & " " & MainFormGS & Replace(Format(sub_delayV + IntTimeTXT, "0.0"), "-", "") & " " & MainFormSyncSlow & MainFormGE
+			If Format(sub_delayV + StartTimeOffset, "0.0") < 0 Then
+				OSDLabel.Text = MainFormSSyncSOSD & " " & MainFormGS & Replace(Format(sub_delayV + StartTimeOffset, "0.0"), "-", "") & " " & MainFormSyncSlow & MainFormGE
 			End If
-			If Format(sub_delayV + IntTimeTXT, "0.0") = 0 Then
+			If Format(sub_delayV + StartTimeOffset, "0.0") = 0 Then
 				OSDLabel.Text = MainFormSSyncDOSD
 			End If
 		End If

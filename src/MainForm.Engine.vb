@@ -68,11 +68,11 @@ Partial Public Class MainForm
                 Try
                     ' First space-separated token after the marker, e.g. "A:  12.3 V: 12.3" gives
                     ' "12.3".
-                    Dim HMSStr As String = Split(LTrim(Mid(StatusLine, InStrRev(StatusLine, StatusMarker) + Len(StatusMarker))), " ")(0)
+                    Dim SecondsStr As String = Split(LTrim(Mid(StatusLine, InStrRev(StatusLine, StatusMarker) + Len(StatusMarker))), " ")(0)
                     If SEEKSTA = False Then
                         ' Shown time is the reported position minus the start offset in
-                        ' IntTimeTXT. It is not updated while SEEKSTA is set.
-                        NowTimeSec.Text = Val(HMSStr) - Val(IntTimeTXT)
+                        ' StartTimeOffset. It is not updated while SEEKSTA is set.
+                        NowTimeSec.Text = Val(SecondsStr) - StartTimeOffset
                     End If
                     MPlayerLogForm.OutputBox3.Text = LTrim(RTrim(Replace(StatusLine, vbCr, Nothing)))
 
@@ -101,7 +101,7 @@ Partial Public Class MainForm
                     If ProcessV = False Then
                         ProcessV = True
                     End If
-                Catch mjerr As Exception
+                Catch ex As Exception
                 End Try
             Else
                 If ProcessV = False Then
@@ -115,32 +115,32 @@ Partial Public Class MainForm
 
     Private Sub GETPP_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GETPP.Tick
 
-        Dim writetemp As UInteger
+        Dim BytesWritten As UInteger
         Dim byteArray As Byte()
 
         If Not (InputHandle Is Nothing OrElse InputHandle.IsClosed) Then
             byteArray = Encoding.GetEncoding(0).GetBytes("pausing_keep_force get_percent_pos " & vbCrLf)
-            writetemp = 0
+            BytesWritten = 0
             ' Length - 1 leaves out the final LF of vbCrLf, so the command goes down the pipe
             ' ending in CR only. GetEncoding(0) is the system ANSI code page.
-            WindowsAPIs.WriteFile(InputHandle, byteArray, byteArray.Length - 1, writetemp, 0)
+            WindowsAPIs.WriteFile(InputHandle, byteArray, byteArray.Length - 1, BytesWritten, 0)
         End If
 
     End Sub
 
     Public Sub MsgSend(ByVal msg As String)
         If Not (InputHandle Is Nothing OrElse InputHandle.IsClosed) Then
-            Dim writetemp As UInteger
+            Dim BytesWritten As UInteger
             Dim byteArray As Byte() = Encoding.GetEncoding(0).GetBytes(msg & vbCrLf)
-            writetemp = 0
-            WindowsAPIs.WriteFile(InputHandle, byteArray, byteArray.Length - 1, writetemp, 0)
+            BytesWritten = 0
+            WindowsAPIs.WriteFile(InputHandle, byteArray, byteArray.Length - 1, BytesWritten, 0)
             ' For interlaced video that is playing, unmuted and at nonzero volume, the volume is
             ' sent again after each command.
             If InterlacedVStr = "Interlaced" AndAlso MuteToolStripMenuItem.Checked = False Then
                 If VolVal.Text <> 0 Then
                     If PlayVL = "PLAY" Then
                         byteArray = Encoding.GetEncoding(0).GetBytes("pausing_keep_force volume " & VolVal.Text & " 1 " & vbCrLf)
-                        WindowsAPIs.WriteFile(InputHandle, byteArray, byteArray.Length - 1, writetemp, 0)
+                        WindowsAPIs.WriteFile(InputHandle, byteArray, byteArray.Length - 1, BytesWritten, 0)
                     End If
                 End If
             End If
@@ -175,8 +175,8 @@ Partial Public Class MainForm
             End While
 
             Dim [handles] As IntPtr() = New IntPtr(1) {}
-            [handles](0) = CType(ProcessHandle, IntPtr)
-            [handles](1) = CType(ThreadSignal.SafeWaitHandle.DangerousGetHandle(), IntPtr)
+            [handles](0) = ProcessHandle
+            [handles](1) = ThreadSignal.SafeWaitHandle.DangerousGetHandle()
 
             ' Output is drained before this check, so the last lines the player wrote are shown
             ' before EndOfProcess runs. With a zero timeout this never blocks, and only index 0,
@@ -198,7 +198,7 @@ Partial Public Class MainForm
         ' With RefBool set, the display reset and the playlist advance are both skipped. The
         ' handles are still released.
         If RefBool = False Then
-            IntTimeTXT = 0
+            StartTimeOffset = 0
             NowTimeSec.Text = "0"
             TotalTimeSec.Text = "0"
             nowhms = "00:00:00"
@@ -244,30 +244,30 @@ Partial Public Class MainForm
             ' call.
             If Not (PlaySign OrElse ExitSign) Then
 
-                Dim Slct As ListView
+                Dim ActiveList As ListView
 
                 ' Uses the visible playlist when it has items, otherwise playlistback. Column 3
                 ' holds the entry ID and column 2 its path.
                 If PlaylistForm.ListView1.Items.Count Then
-                    Slct = PlaylistForm.ListView1
+                    ActiveList = PlaylistForm.ListView1
                 Else
-                    Slct = playlistback
+                    ActiveList = playlistback
                 End If
 
-                If Slct.Items.Count <> 0 Then
+                If ActiveList.Items.Count <> 0 Then
 
-                    For i As Integer = 0 To Slct.Items.Count - 1
+                    For i As Integer = 0 To ActiveList.Items.Count - 1
 
-                        If Slct.Items(i).SubItems(3).Text = SelectPlayIndexID Then
+                        If ActiveList.Items(i).SubItems(3).Text = SelectPlayIndexID Then
 
                             ' PrevListSignBool picks the previous entry and is cleared after one
                             ' use. At either end of the list nothing new is opened.
                             If PrevListSignBool = False Then
 
-                                If i + 1 < Slct.Items.Count Then
+                                If i + 1 < ActiveList.Items.Count Then
                                     ListSignalPublic = 1
-                                    ListValPublic = Slct.Items(i + 1).SubItems(2).Text
-                                    SelectPlayIndexID = Slct.Items(i + 1).SubItems(3).Text
+                                    ListValPublic = ActiveList.Items(i + 1).SubItems(2).Text
+                                    SelectPlayIndexID = ActiveList.Items(i + 1).SubItems(3).Text
                                     OpenFileToolStripMenuItem_Click(Nothing, Nothing)
                                 End If
 
@@ -275,8 +275,8 @@ Partial Public Class MainForm
 
                                 If -1 < (i - 1) Then
                                     ListSignalPublic = 1
-                                    ListValPublic = Slct.Items(i - 1).SubItems(2).Text
-                                    SelectPlayIndexID = Slct.Items(i - 1).SubItems(3).Text
+                                    ListValPublic = ActiveList.Items(i - 1).SubItems(2).Text
+                                    SelectPlayIndexID = ActiveList.Items(i - 1).SubItems(3).Text
                                     OpenFileToolStripMenuItem_Click(Nothing, Nothing)
                                 End If
 
@@ -353,7 +353,7 @@ Partial Public Class MainForm
     ''' </summary>
     Public Function UTFCHKFN(ByVal PATHV As String) As String
         Dim b As BinaryReader
-        Dim EncLabel As String = ""
+        Dim HeadBytes As String = ""
         Dim i As Short = 0
 
         ' A missing path returns "NotFound" instead of an encoding name or "".
@@ -365,10 +365,10 @@ Partial Public Class MainForm
         b = New BinaryReader(New FileStream(PATHV, FileMode.Open, FileAccess.Read))
         '先頭４バイト読み込む
         Do
-            ' Read errors past the end of a short file are swallowed, so EncLabel may hold fewer
+            ' Read errors past the end of a short file are swallowed, so HeadBytes may hold fewer
             ' than four values.
             Try
-                EncLabel = EncLabel & CStr(b.ReadByte()) & " "
+                HeadBytes = HeadBytes & b.ReadByte() & " "
             Catch ex As Exception
             End Try
             i = i + 1
@@ -380,17 +380,17 @@ Partial Public Class MainForm
         Try
             ' The Split fields are strings compared with numbers. In a file shorter than the bytes
             ' being tested, an empty field or a missing index throws, and the Catch returns "".
-            If Split(EncLabel, " ")(0) = 254 And Split(EncLabel, " ")(1) = 255 Then
+            If Split(HeadBytes, " ")(0) = 254 And Split(HeadBytes, " ")(1) = 255 Then
                 Return "UTF-16BE"
-            ElseIf Split(EncLabel, " ")(0) = 255 And Split(EncLabel, " ")(1) = 254 And Not EncLabel.StartsWith("255 254 0 0 ") Then
+            ElseIf Split(HeadBytes, " ")(0) = 255 And Split(HeadBytes, " ")(1) = 254 And Not HeadBytes.StartsWith("255 254 0 0 ") Then
                 Return "UTF-16LE"
-            ElseIf Split(EncLabel, " ")(0) = 247 And Split(EncLabel, " ")(1) = 100 And Split(EncLabel, " ")(2) = 76 Then
+            ElseIf Split(HeadBytes, " ")(0) = 247 And Split(HeadBytes, " ")(1) = 100 And Split(HeadBytes, " ")(2) = 76 Then
                 Return "UTF-1"
-            ElseIf Split(EncLabel, " ")(0) = 239 And Split(EncLabel, " ")(1) = 187 And Split(EncLabel, " ")(2) = 191 Then
+            ElseIf Split(HeadBytes, " ")(0) = 239 And Split(HeadBytes, " ")(1) = 187 And Split(HeadBytes, " ")(2) = 191 Then
                 Return "UTF-8"
-            ElseIf Split(EncLabel, " ")(0) = 0 And Split(EncLabel, " ")(1) = 0 And Split(EncLabel, " ")(2) = 254 And Split(EncLabel, " ")(3) = 255 Then
+            ElseIf Split(HeadBytes, " ")(0) = 0 And Split(HeadBytes, " ")(1) = 0 And Split(HeadBytes, " ")(2) = 254 And Split(HeadBytes, " ")(3) = 255 Then
                 Return "UTF-32BE"
-            ElseIf Split(EncLabel, " ")(0) = 255 And Split(EncLabel, " ")(1) = 254 And Split(EncLabel, " ")(2) = 0 And Split(EncLabel, " ")(3) = 0 Then
+            ElseIf Split(HeadBytes, " ")(0) = 255 And Split(HeadBytes, " ")(1) = 254 And Split(HeadBytes, " ")(2) = 0 And Split(HeadBytes, " ")(3) = 0 Then
                 Return "UTF-32LE"
             Else
                 Return ""
@@ -420,29 +420,29 @@ Partial Public Class MainForm
             End If
         ElseIf CDbl(Split(CStr(TimeV), ".")(0)) / 60 < 60 Then
             ' E.g. 75.5 gives "00:01:15.50". Whole minutes come from the text before "." in CStr.
-            Dim TimeVtemp As Single = TimeV / 60
-            Dim TEMPStr As String = Split(CStr(TimeVtemp), ".")(0) & ":" & Format(TimeV - Val(60) * CDbl(Split(CStr(TimeVtemp), ".")(0)), "00.00")
-            If CDbl(Split(CStr(TimeVtemp), ".")(0)) < 10 Then
-                OutputVs = "00:0" & TEMPStr
+            Dim Minutes As Single = TimeV / 60
+            Dim MinSecStr As String = Split(CStr(Minutes), ".")(0) & ":" & Format(TimeV - 60 * CDbl(Split(CStr(Minutes), ".")(0)), "00.00")
+            If CDbl(Split(CStr(Minutes), ".")(0)) < 10 Then
+                OutputVs = "00:0" & MinSecStr
             Else
-                OutputVs = "00:" & TEMPStr
+                OutputVs = "00:" & MinSecStr
             End If
         Else
-            Dim TimeVtemp As Single = TimeV / 60
-            Dim MINSINGLE As Single = (Split(CStr(TimeVtemp), ".")(0) / 60)
+            Dim Minutes As Single = TimeV / 60
+            Dim Hours As Single = (Split(CStr(Minutes), ".")(0) / 60)
             ' E.g. 3725.25 gives hours 1, minutes 2 and seconds 5.25, so "01:02:05.25".
-            Dim MINTEMP As String = Int(TimeVtemp - Val(60) * CDbl(Split(CStr(MINSINGLE), ".")(0))) & ":" & Format(TimeV - Val(60) * CDbl(Split(CStr(TimeVtemp), ".")(0)), "00.00")
-            If CDbl(Split(CStr(MINSINGLE), ".")(0)) < 10 Then
-                If Int(TimeVtemp - Val(60) * CDbl(Split(CStr(MINSINGLE), ".")(0))) < 10 Then
-                    OutputVs = "0" & Split(CStr(MINSINGLE), ".")(0) & ":0" & MINTEMP
+            Dim MinSecStr As String = Int(Minutes - 60 * CDbl(Split(CStr(Hours), ".")(0))) & ":" & Format(TimeV - 60 * CDbl(Split(CStr(Minutes), ".")(0)), "00.00")
+            If CDbl(Split(CStr(Hours), ".")(0)) < 10 Then
+                If Int(Minutes - 60 * CDbl(Split(CStr(Hours), ".")(0))) < 10 Then
+                    OutputVs = "0" & Split(CStr(Hours), ".")(0) & ":0" & MinSecStr
                 Else
-                    OutputVs = "0" & Split(CStr(MINSINGLE), ".")(0) & ":" & MINTEMP
+                    OutputVs = "0" & Split(CStr(Hours), ".")(0) & ":" & MinSecStr
                 End If
             Else
-                If Int(TimeVtemp - Val(60) * CDbl(Split(CStr(MINSINGLE), ".")(0))) < 10 Then
-                    OutputVs = Split(CStr(MINSINGLE), ".")(0) & ":0" & MINTEMP
+                If Int(Minutes - 60 * CDbl(Split(CStr(Hours), ".")(0))) < 10 Then
+                    OutputVs = Split(CStr(Hours), ".")(0) & ":0" & MinSecStr
                 Else
-                    OutputVs = Split(CStr(MINSINGLE), ".")(0) & ":" & MINTEMP
+                    OutputVs = Split(CStr(Hours), ".")(0) & ":" & MinSecStr
                 End If
             End If
         End If
@@ -467,16 +467,16 @@ Partial Public Class MainForm
             ' While percent polling is on, the player's reported percentage is used instead of the
             ' time ratio.
             If GETPP.Enabled = True Then
-                SeekPer = CDbl(GETPPV) / 100
+                SeekPer = GETPPV / 100
             Else
-                SeekPer = CDbl(NowTime) / CDbl(TotalTime)
+                SeekPer = NowTime / TotalTime
             End If
             ' The slider travels over the panel width minus its own width, e.g. (500 - 20) * 30 /
             ' 120 = 120.
             Dim SeekOut As Integer = Int((SliderPan.Width - Slider.Width) * SeekPer)
 
-            ' While NOWMOVE is set, the slider is left where it is.
-            If NOWMOVE = False Then
+            ' While SliderDragging is set, the slider is left where it is.
+            If SliderDragging = False Then
                 Slider.Left = SeekOut
             End If
         End If

@@ -10,7 +10,7 @@ Partial Public Class MainForm
     ''' marker here.
     ''' </summary>
     Public ProcessHandle As IntPtr = IntPtr.Zero
-    Dim IntTimeTXT As Single = 0
+    Dim StartTimeOffset As Single = 0
     ''' <summary>
     ''' The event starts unsignaled and stays signaled after Set until Reset is called, releasing
     ''' every waiting thread.

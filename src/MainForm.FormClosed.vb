@@ -277,17 +277,17 @@ Partial Public Class MainForm
     ''' </summary>
     Private Sub FontPath()
 
-        Dim WindowsDir As String = Environment.SystemDirectory
+        Dim SystemDir As String = Environment.SystemDirectory
         ' InStr is 1-based and compares case-insensitively here, and it returns the first match.
         ' If a folder above the system folder also contains "system", the path is cut at that
         ' earlier point.
-        Dim num As Integer = InStr(WindowsDir, "system", vbTextCompare)
+        Dim SystemPos As Integer = InStr(SystemDir, "system", vbTextCompare)
 
-        ' When "system" is not found, num is 0 and FontPathV is left as it was.
-        If num <> 0 Then
-            ' Example: SystemDirectory "C:\Windows\system32" gives num 12. Left(…, 11) is
+        ' When "system" is not found, SystemPos is 0 and FontPathV is left as it was.
+        If SystemPos <> 0 Then
+            ' Example: SystemDirectory "C:\Windows\system32" gives SystemPos 12. Left(…, 11) is
             ' "C:\Windows\", so the result is "C:\Windows\Fonts\" followed by FontNameV.
-            FontPathV = Strings.Left(WindowsDir, num - 1) + "Fonts\" + FontNameV
+            FontPathV = Strings.Left(SystemDir, SystemPos - 1) + "Fonts\" + FontNameV
         End If
     End Sub
 

@@ -19,26 +19,22 @@ Partial Public Class MainForm
     ''' DirectoryPathLength.WindowsXP.
     ''' </summary>
     Public Function GetShortPathName(ByVal strPath As String, Optional ByVal enumDirectoryPathLength As DirectoryPathLength = DirectoryPathLength.WindowsXP) As String
-        Dim i As Integer
         ' The builder's capacity and the length argument on the next line use the same value, so
         ' the callee is told exactly how much room the builder has.
-        Dim shotPath As StringBuilder = New StringBuilder(CInt(enumDirectoryPathLength))
+        Dim shortPath As StringBuilder = New StringBuilder(CInt(enumDirectoryPathLength))
         ' With three arguments this call cannot bind to this two-parameter method, so it goes to a
         ' different GetShortPathName overload rather than recursing.
-        i = GetShortPathName(strPath, shotPath, CInt(enumDirectoryPathLength))
-        ' The caller gets only the builder's text; the value stored in i has no effect on the
-        ' result.
-        Return shotPath.ToString
+        GetShortPathName(strPath, shortPath, CInt(enumDirectoryPathLength))
+        Return shortPath.ToString
     End Function
     ''' <summary>
     ''' Mirror of GetShortPathName that returns the long form, with the same buffer sizing and the
     ''' same default length.
     ''' </summary>
     Public Function GetLongPathName(ByVal strPath As String, Optional ByVal enumDirectoryPathLength As DirectoryPathLength = DirectoryPathLength.WindowsXP) As String
-        Dim i As Integer
         Dim longPath As StringBuilder = New StringBuilder(CInt(enumDirectoryPathLength))
         ' This three-argument call also goes to a different overload, not back into this method.
-        i = GetLongPathName(strPath, longPath, CInt(enumDirectoryPathLength))
+        GetLongPathName(strPath, longPath, CInt(enumDirectoryPathLength))
         Return longPath.ToString
     End Function
 

@@ -442,7 +442,7 @@ Partial Public Class MainForm
         PlayTaskTimer.Enabled = False
         Dim Info As String = OutputBox.Text
         TotalTimeSec.Text = Val(IdentifyValue(Info, "ID_LENGTH"))
-        IntTimeTXT = Val(IdentifyValue(Info, "ID_START_TIME"))
+        StartTimeOffset = Val(IdentifyValue(Info, "ID_START_TIME"))
         VideoWidth.Text = Val(IdentifyValue(Info, "ID_VIDEO_WIDTH"))
         VideoHeight.Text = Val(IdentifyValue(Info, "ID_VIDEO_HEIGHT"))
         AspectOutputV = Val(IdentifyValue(Info, "ID_VIDEO_ASPECT"))
@@ -607,16 +607,16 @@ Partial Public Class MainForm
 
     ''' <summary>A press takes hold of the slider's knob; moving drags it; the click seeks there.</summary>
     Private Sub Slider_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Slider.MouseDown
-        NOWMOVE = True
-        TXV = e.X
+        SliderDragging = True
+        SliderGrabX = e.X
     End Sub
 
     Private Sub Slider_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Slider.MouseMove
-        If NOWMOVE Then Slider.Left = Math.Max(0, Math.Min(SliderPan.Width - Slider.Width, Slider.Left + e.X - TXV))
+        If SliderDragging Then Slider.Left = Math.Max(0, Math.Min(SliderPan.Width - Slider.Width, Slider.Left + e.X - SliderGrabX))
     End Sub
 
     Private Sub Slider_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Slider.Click
-        NOWMOVE = False
+        SliderDragging = False
         SEEKSTA = True
         MsgSend("pausing_keep_force seek " & (100 * Slider.Left / (SliderPan.Width - Slider.Width)).ToString("0.0", Globalization.CultureInfo.InvariantCulture) & " 1")
         MDelay.Enabled = False
@@ -649,7 +649,7 @@ Partial Public Class MainForm
     ''' <summary>VolVal holds 0–100; the slider shows it and the engine gets it.</summary>
     Private Sub SetVolume(ByVal Volume As Integer)
         VolVal.Text = Math.Max(0, Math.Min(100, Volume))
-        If Not VOLNOWMOVE Then VolumeSlider.Left = (VolumeSliderPan.Width - VolumeSlider.Width) * VolVal.Text / 100
+        If Not VolumeSliderDragging Then VolumeSlider.Left = (VolumeSliderPan.Width - VolumeSlider.Width) * VolVal.Text / 100
         ' The engine's volume command would unmute it; while muted the level waits for unmuting.
         If Not MuteToolStripMenuItem.Checked Then MsgSend("pausing_keep_force volume " & VolVal.Text & " 1")
         ShowOSD(MainFormSoundOSD & " " & VolVal.Text)
@@ -664,21 +664,21 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub VolumeSlider_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles VolumeSlider.MouseDown
-        VOLNOWMOVE = True
-        VOLTXV = e.X
+        VolumeSliderDragging = True
+        VolumeSliderGrabX = e.X
         SoundM.Enabled = True
     End Sub
 
     Private Sub VolumeSlider_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles VolumeSlider.MouseMove
-        If Not VOLNOWMOVE Then Exit Sub
-        VolumeSlider.Left = Math.Max(0, Math.Min(VolumeSliderPan.Width - VolumeSlider.Width, VolumeSlider.Left + e.X - VOLTXV))
+        If Not VolumeSliderDragging Then Exit Sub
+        VolumeSlider.Left = Math.Max(0, Math.Min(VolumeSliderPan.Width - VolumeSlider.Width, VolumeSlider.Left + e.X - VolumeSliderGrabX))
         SetVolume(100 * VolumeSlider.Left / (VolumeSliderPan.Width - VolumeSlider.Width))
     End Sub
 
     ''' <summary>Lets go of the volume knob once the mouse button is up.</summary>
     Private Sub SoundM_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles SoundM.Tick
         If MouseButtons = MouseButtons.None Then
-            VOLNOWMOVE = False
+            VolumeSliderDragging = False
             SoundM.Enabled = False
         End If
     End Sub
@@ -1023,7 +1023,7 @@ Partial Public Class MainForm
         If MVHide AndAlso (MousePosition.X <> OldX OrElse MousePosition.Y <> OldY) Then
             Cursor.Show()
             MVHide = False : MVShow = True
-            TimeEX = 0
+            CursorIdleTicks = 0
         End If
     End Sub
 
@@ -1036,11 +1036,11 @@ Partial Public Class MainForm
         NewX = MousePosition.X : NewY = MousePosition.Y
         If NewX <> OldX OrElse NewY <> OldY Then
             OldX = NewX : OldY = NewY
-            TimeEX = 0
+            CursorIdleTicks = 0
         Else
-            TimeEX += 1
+            CursorIdleTicks += 1
         End If
-        If TimeEX >= 20 AndAlso VideoWindowOutPanel.ClientRectangle.Contains(VideoWindowOutPanel.PointToClient(New Point(NewX, NewY))) Then
+        If CursorIdleTicks >= 20 AndAlso VideoWindowOutPanel.ClientRectangle.Contains(VideoWindowOutPanel.PointToClient(New Point(NewX, NewY))) Then
             Cursor.Hide()
             MVHide = True : MVShow = False
         End If

@@ -32,10 +32,10 @@ Partial Public Class MainForm
             If ScaleUpDownV > 0.1 Then ScaleUpDownV = ScaleUpDownV - 0.1
             ' The prefix keeps the engine's current pause state, and the trailing 1 makes the
             ' number an absolute scale rather than a step.
-            MsgSend("pausing_keep_force sub_scale " & CStr(ScaleUpDownV) & " 1 ")
+            MsgSend("pausing_keep_force sub_scale " & ScaleUpDownV & " 1 ")
         Else
             If NSizeNumericUpDownV > 0.1 Then NSizeNumericUpDownV = NSizeNumericUpDownV - 0.1
-            MsgSend("pausing_keep_force sub_scale " & CStr(NSizeNumericUpDownV) & " 1 ")
+            MsgSend("pausing_keep_force sub_scale " & NSizeNumericUpDownV & " 1 ")
         End If
         SScale_OSD()
     End Sub
@@ -45,10 +45,10 @@ Partial Public Class MainForm
             ' The check runs before the add, so the value can end just above 100: 100.0 becomes
             ' 100.1 and then stops.
             If ScaleUpDownV <= 100 Then ScaleUpDownV = ScaleUpDownV + 0.1
-            MsgSend("pausing_keep_force sub_scale " & CStr(ScaleUpDownV) & " 1 ")
+            MsgSend("pausing_keep_force sub_scale " & ScaleUpDownV & " 1 ")
         Else
             If NSizeNumericUpDownV <= 100 Then NSizeNumericUpDownV = NSizeNumericUpDownV + 0.1
-            MsgSend("pausing_keep_force sub_scale " & CStr(NSizeNumericUpDownV) & " 1 ")
+            MsgSend("pausing_keep_force sub_scale " & NSizeNumericUpDownV & " 1 ")
         End If
         SScale_OSD()
     End Sub

@@ -14,10 +14,10 @@ Partial Public Class MainForm
     ''' </summary>
     Public OutputHandle As SafeFileHandle
     Private InputHandle As SafeFileHandle
-    Private TXV As Long
-    Private NOWMOVE As Boolean
-    Private VOLTXV As Long
-    Private VOLNOWMOVE As Boolean
+    Private SliderGrabX As Long
+    Private SliderDragging As Boolean
+    Private VolumeSliderGrabX As Long
+    Private VolumeSliderDragging As Boolean
     ''' <summary>
     ''' The array is declared without bounds, so it is Nothing until assigned. Reading Length or an
     ''' element before then throws NullReferenceException.
@@ -38,7 +38,7 @@ Partial Public Class MainForm
     ''' </summary>
     Private Declare Function SendMessage Lib "user32" _
         Alias "SendMessageW" (ByVal hwnd As IntPtr, _
-                             ByVal uMgs As Integer, _
+                             ByVal uMsg As Integer, _
                              ByVal wParam As IntPtr, _
                              ByVal lParam As IntPtr) As IntPtr
     ''' <summary>
@@ -88,7 +88,7 @@ Partial Public Class MainForm
     ''' </summary>
     Private Const WM_NCLBUTTONDOWN As Integer = &HA1
     Public BottomPanelH As Double
-    Private TimeEX As Object
+    Private CursorIdleTicks As Object
     Private RzWidth As String
     Private RzHeight As String
     Private RzX As String
