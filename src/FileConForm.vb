@@ -12,25 +12,25 @@ Public Class FileConForm
     ''' <summary>
     ''' Associates an extension with a ProgID. The extension key's default value names the ProgID,
     ''' and the ProgID's "open" and "play" verbs both run this executable, its path in quotes, with
-    ''' "%l", the long file name. Extension3 is the label of the "play" verb. On Error Resume Next
+    ''' "%l", the long file name. PlayVerbLabel is the label of the "play" verb. On Error Resume Next
     ''' skips any failed write, such as one without write access, and goes on to the next.
     ''' </summary>
-    Private Sub RegCreate(ByVal Extension, ByVal Extension2, ByVal Extension3, ByVal IconPath)
+    Private Sub RegCreate(ByVal Extension, ByVal ProgId, ByVal PlayVerbLabel, ByVal IconPath)
         On Error Resume Next
         Dim Reg As Microsoft.Win32.RegistryKey
         Reg = Microsoft.Win32.Registry.ClassesRoot.CreateSubKey(Extension)
-        Reg.SetValue("", Extension2)
+        Reg.SetValue("", ProgId)
         Reg.Close()
-        Reg = Registry.ClassesRoot.CreateSubKey(Extension2 & "\shell\open\command")
+        Reg = Registry.ClassesRoot.CreateSubKey(ProgId & "\shell\open\command")
         Reg.SetValue("", """" & Application.ExecutablePath & """ ""%l"" ")
         Reg.Close()
-        Reg = Registry.ClassesRoot.CreateSubKey(Extension2 & "\shell\play")
-        Reg.SetValue("", Extension3)
+        Reg = Registry.ClassesRoot.CreateSubKey(ProgId & "\shell\play")
+        Reg.SetValue("", PlayVerbLabel)
         Reg.Close()
-        Reg = Registry.ClassesRoot.CreateSubKey(Extension2 & "\shell\play\command")
+        Reg = Registry.ClassesRoot.CreateSubKey(ProgId & "\shell\play\command")
         Reg.SetValue("", """" & Application.ExecutablePath & """ ""%l"" ")
         Reg.Close()
-        Reg = Registry.ClassesRoot.CreateSubKey(Extension2 & "\DefaultIcon")
+        Reg = Registry.ClassesRoot.CreateSubKey(ProgId & "\DefaultIcon")
         Reg.SetValue("", IconPath)
         Reg.Close()
     End Sub
@@ -40,20 +40,20 @@ Public Class FileConForm
     ''' only while it names this player's ProgID; the ProgID tree goes whole. Errors are ignored,
     ''' for example when the tree is already gone.
     ''' </summary>
-    Private Sub RegDelete(ByVal Extension, ByVal Extension2)
+    Private Sub RegDelete(ByVal Extension, ByVal ProgId)
         On Error Resume Next
         Dim RegMain As Microsoft.Win32.RegistryKey
         RegMain = Microsoft.Win32.Registry.ClassesRoot.CreateSubKey(Extension)
-        If RegMain.GetValue("") = Extension2 Then RegMain.DeleteValue("")
+        If RegMain.GetValue("") = ProgId Then RegMain.DeleteValue("")
         RegMain.Close()
-        Microsoft.Win32.Registry.ClassesRoot.DeleteSubKeyTree(Extension2)
+        Microsoft.Win32.Registry.ClassesRoot.DeleteSubKeyTree(ProgId)
     End Sub
     Private Sub CloseButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseButton.Click
         Close()
     End Sub
 
 
-    Private Sub ConfigForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub FileConForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
         ' "Auto-select" skips the language file, and the built-in texts and fonts stay.
         Dim WhatLangIsThis As String = LangSel()
@@ -62,8 +62,8 @@ Public Class FileConForm
             If Not My.Computer.FileSystem.FileExists(AppInfoDirectoryPath & "\lang\" & WhatLangIsThis) Then
                 MsgBox(WhatLangIsThis & " not found")
             Else
-                Dim files As System.IO.StreamReader = New System.IO.StreamReader(AppInfoDirectoryPath & "\lang\" & WhatLangIsThis, System.Text.Encoding.UTF8)
-                Dim reader As XmlTextReader = New XmlTextReader(files)
+                Dim LangStream As System.IO.StreamReader = New System.IO.StreamReader(AppInfoDirectoryPath & "\lang\" & WhatLangIsThis, System.Text.Encoding.UTF8)
+                Dim reader As XmlTextReader = New XmlTextReader(LangStream)
                 Try
                     Dim fname As String = Me.Font.Name 'default font
                     Dim fnamexp As String = Me.Font.Name 'default font
@@ -139,7 +139,7 @@ Public Class FileConForm
                     MsgBox("LANG_LOAD_ERROR :" & ex.Message)
                 Finally
                     reader.Close()
-                    files.Close()
+                    LangStream.Close()
                 End Try
             End If
         End If
@@ -155,15 +155,15 @@ Public Class FileConForm
 
             AddShieldToButton(ExtensionApplyBTN)
         End If
-        Dim TmpString2 As String
+        Dim Extension As String
         ' A box is checked only when the extension's default value equals "LMPlayer" plus the
         ' extension. A missing key gives Nothing, and the exception path leaves it unchecked.
         For i = 0 To ExtensionListView.Items.Count - 1
-            TmpString2 = ExtensionListView.Items(i).SubItems(0).Text
+            Extension = ExtensionListView.Items(i).SubItems(0).Text
             Try
                 Dim RegMain As Microsoft.Win32.RegistryKey
-                RegMain = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(TmpString2)
-                If RegMain.GetValue("") = "LMPlayer" & TmpString2 Then
+                RegMain = Microsoft.Win32.Registry.ClassesRoot.OpenSubKey(Extension)
+                If RegMain.GetValue("") = "LMPlayer" & Extension Then
                     ExtensionListView.Items(i).Checked = 1
                 Else
                     ExtensionListView.Items(i).Checked = 0
@@ -200,21 +200,21 @@ Public Class FileConForm
         End If
 
 
-        Dim TmpString As String
+        Dim Extension As String
         ' Every unchecked item goes through RegDelete. That clears the extension's default value
         ' only when it holds this player's ProgID.
         For i = 0 To ExtensionListView.Items.Count - 1
-            TmpString = ExtensionListView.Items(i).SubItems(0).Text
+            Extension = ExtensionListView.Items(i).SubItems(0).Text
 
             If ExtensionListView.Items(i).Checked Then
 
                 ' The ProgID and icon file name come from the extension. For ".mkv" this gives
                 ' ProgID "LMPlayer.mkv" and icon "<StartupPath>\icon\mkv.ico", because Replace
                 ' removes every dot.
-                RegCreate(TmpString, "LMPlayer" & TmpString, FileConFormStr, Application.StartupPath & "\icon\" & Replace(TmpString, ".", "") & ".ico")
+                RegCreate(Extension, "LMPlayer" & Extension, FileConFormStr, Application.StartupPath & "\icon\" & Replace(Extension, ".", "") & ".ico")
 
             Else
-                RegDelete(TmpString, "LMPlayer" & TmpString)
+                RegDelete(Extension, "LMPlayer" & Extension)
 
 
             End If

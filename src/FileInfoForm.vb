@@ -48,8 +48,8 @@ Public Class FileInfoForm
             If Not My.Computer.FileSystem.FileExists(AppInfoDirectoryPath & "\lang\" & WhatLangIsThis) Then
                 MsgBox(WhatLangIsThis & " not found")
             Else
-                Dim files As System.IO.StreamReader = New System.IO.StreamReader(AppInfoDirectoryPath & "\lang\" & WhatLangIsThis, System.Text.Encoding.UTF8)
-                Dim reader As XmlTextReader = New XmlTextReader(files)
+                Dim LangStream As System.IO.StreamReader = New System.IO.StreamReader(AppInfoDirectoryPath & "\lang\" & WhatLangIsThis, System.Text.Encoding.UTF8)
+                Dim reader As XmlTextReader = New XmlTextReader(LangStream)
                 Try
                     Dim fname As String = Me.Font.Name 'default font
                     Dim fnamexp As String = Me.Font.Name 'default font
@@ -83,7 +83,7 @@ Public Class FileInfoForm
                     MsgBox("LANG_LOAD_ERROR :" & ex.Message)
                 Finally
                     reader.Close()
-                    files.Close()
+                    LangStream.Close()
                 End Try
             End If
         End If

@@ -6,7 +6,7 @@ Public Class FontCIForm
     Private Declare Function ReleaseCapture Lib "user32" () As Integer
     Private Declare Function SendMessage Lib "user32" Alias "SendMessageW" (ByVal hwnd As IntPtr, ByVal uMsg As Integer, ByVal wParam As IntPtr, ByVal lParam As IntPtr) As IntPtr
 
-    Private PT As Integer = 0
+    Private ElapsedTicks As Integer = 0
 
     Public CloseOK As Boolean = False
 
@@ -15,9 +15,9 @@ Public Class FontCIForm
     End Sub
 
     Private Sub ProcessTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProcessTimer.Tick
-        ' PT counts timer ticks, not clock time.
-        PT += 1
-        ProcessTime.Text = "경과시간: " & CStr(PT) & "초"
+        ' ElapsedTicks counts timer ticks, not clock time.
+        ElapsedTicks += 1
+        ProcessTime.Text = "경과시간: " & ElapsedTicks & "초"
     End Sub
 
     Private Sub ExitTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitTimer.Tick
@@ -52,59 +52,58 @@ Public Class FontCIForm
     End Sub
 
     ''' <summary>
-    ''' 256, 128, 32768, 32, 16384 and 64 are the Win32 realtime, high, above normal, normal, below
-    ''' normal and idle priority classes. With no menu item checked, both processes stay at normal.
+    ''' With no menu item checked, both processes stay at normal.
     ''' </summary>
     Private Sub FontCIForm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         If Environment.OSVersion.Platform <> PlatformID.Win32NT Then Exit Sub
 
         If MainForm.PRealtimeToolStripMenuItem.Checked = True Then
             If MainForm.GetCurrentProcess <> Nothing Then
-                MainForm.SetPriorityClass(MainForm.GetCurrentProcess, 256)
+                MainForm.SetPriorityClass(MainForm.GetCurrentProcess, MainForm.PriorityClass.REALTIME_PRIORITY_CLASS)
             End If
 
             If MainForm.ProcessHandle <> Nothing Then
-                MainForm.SetPriorityClass(MainForm.ProcessHandle, 256)
+                MainForm.SetPriorityClass(MainForm.ProcessHandle, MainForm.PriorityClass.REALTIME_PRIORITY_CLASS)
             End If
         ElseIf MainForm.PHighToolStripMenuItem.Checked = True Then
             If MainForm.GetCurrentProcess <> Nothing Then
-                MainForm.SetPriorityClass(MainForm.GetCurrentProcess, 128)
+                MainForm.SetPriorityClass(MainForm.GetCurrentProcess, MainForm.PriorityClass.HIGH_PRIORITY_CLASS)
             End If
 
             If MainForm.ProcessHandle <> Nothing Then
-                MainForm.SetPriorityClass(MainForm.ProcessHandle, 128)
+                MainForm.SetPriorityClass(MainForm.ProcessHandle, MainForm.PriorityClass.HIGH_PRIORITY_CLASS)
             End If
         ElseIf MainForm.PAboveNormalToolStripMenuItem.Checked = True Then
             If MainForm.GetCurrentProcess <> Nothing Then
-                MainForm.SetPriorityClass(MainForm.GetCurrentProcess, 32768)
+                MainForm.SetPriorityClass(MainForm.GetCurrentProcess, MainForm.PriorityClass.ABOVE_NORMAL_PRIORITY_CLASS)
             End If
 
             If MainForm.ProcessHandle <> Nothing Then
-                MainForm.SetPriorityClass(MainForm.ProcessHandle, 32768)
+                MainForm.SetPriorityClass(MainForm.ProcessHandle, MainForm.PriorityClass.ABOVE_NORMAL_PRIORITY_CLASS)
             End If
         ElseIf MainForm.PNormalToolStripMenuItem.Checked = True Then
             If MainForm.GetCurrentProcess <> Nothing Then
-                MainForm.SetPriorityClass(MainForm.GetCurrentProcess, 32)
+                MainForm.SetPriorityClass(MainForm.GetCurrentProcess, MainForm.PriorityClass.NORMAL_PRIORITY_CLASS)
             End If
 
             If MainForm.ProcessHandle <> Nothing Then
-                MainForm.SetPriorityClass(MainForm.ProcessHandle, 32)
+                MainForm.SetPriorityClass(MainForm.ProcessHandle, MainForm.PriorityClass.NORMAL_PRIORITY_CLASS)
             End If
         ElseIf MainForm.PBelowNormalToolStripMenuItem.Checked = True Then
             If MainForm.GetCurrentProcess <> Nothing Then
-                MainForm.SetPriorityClass(MainForm.GetCurrentProcess, 16384)
+                MainForm.SetPriorityClass(MainForm.GetCurrentProcess, MainForm.PriorityClass.BELOW_NORMAL_PRIORITY_CLASS)
             End If
 
             If MainForm.ProcessHandle <> Nothing Then
-                MainForm.SetPriorityClass(MainForm.ProcessHandle, 16384)
+                MainForm.SetPriorityClass(MainForm.ProcessHandle, MainForm.PriorityClass.BELOW_NORMAL_PRIORITY_CLASS)
             End If
         ElseIf MainForm.PIdleToolStripMenuItem.Checked = True Then
             If MainForm.GetCurrentProcess <> Nothing Then
-                MainForm.SetPriorityClass(MainForm.GetCurrentProcess, 64)
+                MainForm.SetPriorityClass(MainForm.GetCurrentProcess, MainForm.PriorityClass.IDLE_PRIORITY_CLASS)
             End If
 
             If MainForm.ProcessHandle <> Nothing Then
-                MainForm.SetPriorityClass(MainForm.ProcessHandle, 64)
+                MainForm.SetPriorityClass(MainForm.ProcessHandle, MainForm.PriorityClass.IDLE_PRIORITY_CLASS)
             End If
 
 
@@ -124,17 +123,17 @@ Public Class FontCIForm
     End Sub
 
     ''' <summary>
-    ''' While fonts are prepared, this process and the helper both run at normal priority (32);
+    ''' While fonts are prepared, this process and the helper both run at normal priority;
     ''' FormClosed restores the chosen level.
     ''' </summary>
     Private Sub FontCIForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If Environment.OSVersion.Platform <> PlatformID.Win32NT Then Exit Sub
         If MainForm.GetCurrentProcess <> Nothing Then
-            MainForm.SetPriorityClass(MainForm.GetCurrentProcess, 32)
+            MainForm.SetPriorityClass(MainForm.GetCurrentProcess, MainForm.PriorityClass.NORMAL_PRIORITY_CLASS)
         End If
 
         If MainForm.ProcessHandle <> Nothing Then
-            MainForm.SetPriorityClass(MainForm.ProcessHandle, 32)
+            MainForm.SetPriorityClass(MainForm.ProcessHandle, MainForm.PriorityClass.NORMAL_PRIORITY_CLASS)
         End If
 
     End Sub

@@ -16,48 +16,48 @@ Public Class MPlayerLogForm
     Private Sub MPlayerLogForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
 
-        Dim LF As String = FunctionCls.LangSel()
+        Dim LangFile As String = FunctionCls.LangSel()
         ' With "Auto-select", or when the language file is missing, the designer fonts stay.
-        If LF = "Auto-select" Then
+        If LangFile = "Auto-select" Then
             Exit Sub
         End If
 
-        If My.Computer.FileSystem.FileExists(FunctionCls.AppInfoDirectoryPath & "\lang\" & LF) = False Then
-            MsgBox(LF & " not found")
+        If My.Computer.FileSystem.FileExists(FunctionCls.AppInfoDirectoryPath & "\lang\" & LangFile) = False Then
+            MsgBox(LangFile & " not found")
             Exit Sub
 
         End If
 
-        Dim fs As New StreamReader(FunctionCls.AppInfoDirectoryPath & "\lang\" & LF, System.Text.Encoding.UTF8)
+        Dim fs As New StreamReader(FunctionCls.AppInfoDirectoryPath & "\lang\" & LangFile, System.Text.Encoding.UTF8)
         Dim rdr As New XmlTextReader(fs)
         ' No external DTD or entities are fetched while reading.
         rdr.XmlResolver = Nothing
         Try
-            Dim FNIN As String = Me.Font.Name
-            Dim FNXPIN As String = Me.Font.Name
-            Dim FSIN As Single = Me.Font.Size
+            Dim LFontName As String = Me.Font.Name
+            Dim LFontNameXP As String = Me.Font.Name
+            Dim LFontSize As Single = Me.Font.Size
             Do While rdr.Read()
                 Application.DoEvents()
                 ' The panel font is rebuilt after every node, so the last value read for each key
                 ' wins.
                 If rdr.Name = "FontName" Then
 
-                    FNIN = rdr.ReadString
+                    LFontName = rdr.ReadString
                 End If
                 If rdr.Name = "FontNameXP" Then
 
-                    FNXPIN = rdr.ReadString
+                    LFontNameXP = rdr.ReadString
                 End If
                 If rdr.Name = "FontSize" Then
 
-                    FSIN = CSng(rdr.ReadString)
+                    LFontSize = CSng(rdr.ReadString)
                 End If
 
                 ' A major version below 6 means Windows XP or earlier, which uses FontNameXP.
                 If Environment.OSVersion.Version.Major < 6 Then
-                    MLPanel.Font = New Font(FNXPIN, FSIN)
+                    MLPanel.Font = New Font(LFontNameXP, LFontSize)
                 Else
-                    MLPanel.Font = New Font(FNIN, FSIN)
+                    MLPanel.Font = New Font(LFontName, LFontSize)
                 End If
             Loop
         Catch ex As Exception

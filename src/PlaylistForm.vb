@@ -9,7 +9,7 @@ Public Class PlaylistForm
     Public SelIndex As Integer = -1
     Private RzWidth, RzHeight, RzX, RzY As String
     Private SearchIndex As Integer = 0
-    Private FSearch As Boolean = False
+    Private SearchRestarted As Boolean = False
     ''' <summary>
     ''' 리스트에 파일 추가
     ''' </summary>
@@ -26,15 +26,15 @@ Public Class PlaylistForm
 
         Dim msitem As ListViewItem
 
-        Dim Pathnameex As String
+        Dim FullPath As String
         Dim i As Integer
         ' Column 0 gets the text after the last backslash, so "C:\a\b.mp3" shows as "b.mp3". A
         ' path with no backslash is shown whole, since InStrRev returns 0.
-        For Each Pathnameex In OpenFileDialog1.FileNames
+        For Each FullPath In OpenFileDialog1.FileNames
             'パス名をスラッシュでトークンに分けファイル名だけ取り出し
 
             '＿ｏＯ＿リスト中にアイテム追加
-            msitem = ListView1.Items.Add(Mid(Pathnameex, InStrRev(Pathnameex, "\") + 1))
+            msitem = ListView1.Items.Add(Mid(FullPath, InStrRev(FullPath, "\") + 1))
             With ListView1
                 ''リストビュー　　　サブアイテム追加
                 For i = 1 To ListView1.Columns.Count
@@ -45,7 +45,7 @@ Public Class PlaylistForm
                 End If
                 'サブアイテム設定
                 msitem.SubItems(1).Text = ""
-                msitem.SubItems(2).Text = Pathnameex
+                msitem.SubItems(2).Text = FullPath
                 ' Each added file takes the next PlayIndexID, so IDs stay distinct within a
                 ' session. The double-click handler reads the ID back with CInt.
                 MainForm.PlayIndexID += 1
@@ -102,35 +102,35 @@ Public Class PlaylistForm
         End If
         Dim SIndex(ListView1.SelectedIndices.Count - 1) As Integer
         Dim tempLvi As ListViewItem
-        Dim l As Integer
-        l = 0
+        Dim SelCount As Integer
+        SelCount = 0
         For Each tempLvi In ListView1.SelectedItems
-            SIndex(l) = tempLvi.Index
-            l += 1
+            SIndex(SelCount) = tempLvi.Index
+            SelCount += 1
         Next
 
         Dim m As Integer
         Dim n As Integer
-        Dim tempLv2 As ListViewItem
+        Dim AboveItem As ListViewItem
         Dim K As Integer
 
         ' SelectedItems comes in index order, so rows move from the top down. A row whose upper
         ' neighbour is selected stays put, so a selected block already at the top keeps its order.
         ' Example: A,B,C with B selected becomes B,A,C.
-        For n = 0 To l - 1
+        For n = 0 To SelCount - 1
             m = SIndex(n)
             If m <> 0 Then
                 '1番目以外の処理
                 If Not ListView1.Items(m - 1).Selected Then
-                    tempLv2 = ListView1.Items(m - 1)
+                    AboveItem = ListView1.Items(m - 1)
                     ' The upper slot takes a clone of the moving row, then the moving row's texts
                     ' and colour are overwritten with the old upper row's.
                     ListView1.Items(m - 1) = ListView1.Items(m).Clone
                     With ListView1
-                        For K = 0 To tempLv2.SubItems.Count - 1
-                            ListView1.Items(m).SubItems(K).Text = tempLv2.SubItems(K).Text
+                        For K = 0 To AboveItem.SubItems.Count - 1
+                            ListView1.Items(m).SubItems(K).Text = AboveItem.SubItems(K).Text
                         Next
-                        .Items(m).BackColor = tempLv2.BackColor
+                        .Items(m).BackColor = AboveItem.BackColor
                         .Items(m).Selected = False
 
                         .Items(m - 1).Selected = True
@@ -146,32 +146,32 @@ Public Class PlaylistForm
         End If
         Dim SIndex(ListView1.SelectedIndices.Count - 1) As Integer
         Dim tempLvi As ListViewItem
-        Dim l As Integer
-        l = 0
+        Dim SelCount As Integer
+        SelCount = 0
         For Each tempLvi In ListView1.SelectedItems
-            SIndex(l) = tempLvi.Index
-            l += 1
+            SIndex(SelCount) = tempLvi.Index
+            SelCount += 1
         Next
 
         Dim m As Integer
         Dim n As Integer
-        Dim tempLvd As ListViewItem
+        Dim BelowItem As ListViewItem
         Dim K As Integer
 
 
         ' Rows are walked from the bottom so the lower selected row moves first and frees the slot
         ' for the one above it. Example: A,B,C with A and B selected becomes C,A,B.
-        For n = l - 1 To 0 Step -1
+        For n = SelCount - 1 To 0 Step -1
             m = SIndex(n)
             If m <> ListView1.Items.Count - 1 Then
                 If Not ListView1.Items(m + 1).Selected Then
-                    tempLvd = ListView1.Items(m + 1)
+                    BelowItem = ListView1.Items(m + 1)
                     ListView1.Items(m + 1) = ListView1.Items(m).Clone
                     With ListView1
-                        For K = 0 To tempLvd.SubItems.Count - 1
-                            ListView1.Items(m).SubItems(K).Text = tempLvd.SubItems(K).Text
+                        For K = 0 To BelowItem.SubItems.Count - 1
+                            ListView1.Items(m).SubItems(K).Text = BelowItem.SubItems(K).Text
                         Next
-                        .Items(m).BackColor = tempLvd.BackColor
+                        .Items(m).BackColor = BelowItem.BackColor
                         .Items(m).Selected = False
                         .Items(m + 1).Selected = True
                     End With
@@ -186,11 +186,11 @@ Public Class PlaylistForm
         End If
         Dim SIndex(ListView1.SelectedIndices.Count - 1) As Integer
         Dim tempLvi As ListViewItem
-        Dim l As Integer
-        l = 0
+        Dim SelCount As Integer
+        SelCount = 0
         For Each tempLvi In ListView1.SelectedItems
-            SIndex(l) = tempLvi.Index
-            l += 1
+            SIndex(SelCount) = tempLvi.Index
+            SelCount += 1
         Next
 
         Dim m As Integer
@@ -199,7 +199,7 @@ Public Class PlaylistForm
         ' m-1 is the target row: the n-th selected row goes to row n. Example: A,B,C,D with C and
         ' D selected becomes C,D,A,B.
         m = 1
-        For n = 0 To l - 1
+        For n = 0 To SelCount - 1
             If m <> 0 Then
                 If Not ListView1.Items(m - 1).Selected Then
                     ListView1.Items.Insert(m - 1, ListView1.Items(SIndex(n)).Clone)
@@ -220,11 +220,11 @@ Public Class PlaylistForm
         End If
         Dim SIndex(ListView1.SelectedIndices.Count - 1) As Integer
         Dim tempLvi As ListViewItem
-        Dim l As Integer
-        l = 0
+        Dim SelCount As Integer
+        SelCount = 0
         For Each tempLvi In ListView1.SelectedItems
-            SIndex(l) = tempLvi.Index
-            l += 1
+            SIndex(SelCount) = tempLvi.Index
+            SelCount += 1
         Next
 
         Dim m As Integer
@@ -233,7 +233,7 @@ Public Class PlaylistForm
         ' m+1 starts at the last row. The insert goes below it, so the original's index is
         ' unchanged when it is removed. Example: A,B,C,D with A selected becomes B,C,D,A.
         m = ListView1.Items.Count - 2
-        For n = l - 1 To 0 Step -1
+        For n = SelCount - 1 To 0 Step -1
             If m <> ListView1.Items.Count - 1 Then
                 If Not ListView1.Items(m + 1).Selected Then
                     ListView1.Items.Insert(m + 2, ListView1.Items(SIndex(n)).Clone)
@@ -438,14 +438,14 @@ Public Class PlaylistForm
         ListView1.Columns.Item(0).Width = MainForm.PlaylistCWidth
     End Sub
 
-    Private Sub MainForm_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
+    Private Sub PlaylistForm_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         If WindowState = FormWindowState.Normal Then
             RzWidth = Size.Width
             RzHeight = Size.Height
         End If
     End Sub
 
-    Private Sub MainForm_LocationChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.LocationChanged
+    Private Sub PlaylistForm_LocationChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.LocationChanged
         If WindowState = FormWindowState.Normal Then
             RzX = Location.X
             RzY = Location.Y
@@ -466,7 +466,7 @@ Public Class PlaylistForm
         Dim lvi As ListViewItem
         Dim H As Integer
         Dim N As Integer
-        Dim j As Boolean = False
+        Dim AnyMatch As Boolean = False
 
 
         If DataSearchTextBox.Text = "" Then
@@ -484,16 +484,12 @@ Public Class PlaylistForm
         Else
             SearchIndex = SelIndex + 1
 
-            ' FSearch marks that the search already restarted from the top, so the restart
+            ' SearchRestarted marks that the search already restarted from the top, so the restart
             ' question is asked only once per search.
-            If SearchIndex > ListView1.Items.Count - 1 AndAlso FSearch = False Then
-                Dim dr As DialogResult
-
-                dr = MessageBox.Show(PlaylistsearchDnonestr & vbCrLf & PlaylistsearchFirststr, Playlistnotificationstr, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-
-                If DialogResult.Yes = dr Then
+            If SearchIndex > ListView1.Items.Count - 1 AndAlso SearchRestarted = False Then
+                If DialogResult.Yes = MessageBox.Show(PlaylistsearchDnonestr & vbCrLf & PlaylistsearchFirststr, Playlistnotificationstr, MessageBoxButtons.YesNo, MessageBoxIcon.Question) Then
                     SearchIndex = 0
-                    FSearch = True
+                    SearchRestarted = True
                 Else
                 End If
             End If
@@ -508,12 +504,12 @@ search:
             lvi.BackColor = System.Drawing.Color.FromName("Window")
         Next
 
-        ' Every matching title is highlighted. j records whether any match exists. InStr returns a
+        ' Every matching title is highlighted. AnyMatch records whether any match exists. InStr returns a
         ' position, and CompareMethod.Text ignores case.
         For H = 0 To ListView1.Items.Count - 1
             If InStr(ListView1.Items(H).SubItems(0).Text, DataSearchTextBox.Text, CompareMethod.Text) Then
                 ListView1.Items(H).BackColor = System.Drawing.Color.LemonChiffon
-                j = True
+                AnyMatch = True
             End If
         Next
 
@@ -528,17 +524,13 @@ search:
             Else
                 ' With no match anywhere, the restart question comes at the first non-matching row
                 ' rather than at the end.
-                If N = ListView1.Items.Count - 1 OrElse Not j Then
-                    If FSearch = False Then
+                If N = ListView1.Items.Count - 1 OrElse Not AnyMatch Then
+                    If SearchRestarted = False Then
 
 
-                        Dim dr As DialogResult
-
-                        dr = MessageBox.Show(PlaylistsearchDnonestr & vbCrLf & PlaylistsearchFirststr, Playlistnotificationstr, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-
-                        If DialogResult.Yes = dr Then
+                        If DialogResult.Yes = MessageBox.Show(PlaylistsearchDnonestr & vbCrLf & PlaylistsearchFirststr, Playlistnotificationstr, MessageBoxButtons.YesNo, MessageBoxIcon.Question) Then
                             SearchIndex = 0
-                            FSearch = True
+                            SearchRestarted = True
                             GoTo search
                         Else
                             Exit Sub
@@ -548,11 +540,11 @@ search:
             End If
 
         Next
-        If FSearch AndAlso Not j Then
+        If SearchRestarted AndAlso Not AnyMatch Then
             MessageBox.Show(PlaylistsearchNonestr, Playlistnotificationstr, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
         ' Reset so the next search can offer the restart again.
-        FSearch = False
+        SearchRestarted = False
 
 
     End Sub

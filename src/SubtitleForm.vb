@@ -3,8 +3,9 @@ Imports System.Text
 Imports System.Xml
 
 ''' <summary>
-''' Subtitle settings window. Each control edits the MainForm field of the same name plus "V";
-''' Apply writes them back and restarts the engine with them.
+''' Subtitle settings window. Each control edits the MainForm field of the same name plus "V"
+''' (BorderStyleComboBox edits BorderStyleV, as 1 or 3); Apply writes them back and restarts the
+''' engine with them.
 ''' </summary>
 Public Class SubtitleForm
 
