@@ -424,11 +424,11 @@ Partial Public Class MainForm
     End Sub
 
     ''' <summary>
-    ''' DetailAudioInfo is called on each tick only while DetailInfoBool is False.
+    ''' DetailStreamInfo is called on each tick only while DetailInfoBool is False.
     ''' </summary>
     Private Sub DetailStreamInfoTimer_Tick(sender As System.Object,  e As System.EventArgs) Handles DetailStreamInfoTimer.Tick
         If DetailInfoBool = False Then
-            DetailAudioInfo()
+            DetailStreamInfo()
         End If
     End Sub
 

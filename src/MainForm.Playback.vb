@@ -86,13 +86,13 @@ Partial Public Class MainForm
     ''' their own names). Auto-select brings the built-in texts back.
     ''' </summary>
     Private Sub MAINLANGLOAD()
-        Dim Controls As New List(Of Object) From {BackwardBTN, PlayPauseBTN, StopBTN, ForwardBTN}
-        Controls.AddRange(MenuItems().Where(Function(I) I.Name <> ""))
+        Dim Translatable As New List(Of Object) From {BackwardBTN, PlayPauseBTN, StopBTN, ForwardBTN}
+        Translatable.AddRange(MenuItems().Where(Function(I) I.Name <> ""))
         Dim Fields = GetType(MainForm).GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public) _
                      .Where(Function(F) F.FieldType Is GetType(String) AndAlso (F.Name.StartsWith("MainForm") OrElse F.Name.EndsWith("FilesStr")))
         If BuiltInTexts Is Nothing Then
             BuiltInTexts = New Dictionary(Of String, Object) From {{"Font", MainPanel.Font}}
-            For Each C As Object In Controls
+            For Each C As Object In Translatable
                 BuiltInTexts("MainForm" & C.Name) = C.Text
             Next
             For Each F In Fields
@@ -101,13 +101,13 @@ Partial Public Class MainForm
         End If
 
         Dim Texts As New Dictionary(Of String, Object)(BuiltInTexts)
-        Dim LF As String = FunctionCls.LangSel()
-        If LF <> "Auto-select" Then
-            If Not My.Computer.FileSystem.FileExists(FunctionCls.AppInfoDirectoryPath & "\lang\" & LF) Then
-                MsgBox(LF & " not found")
+        Dim LangFile As String = FunctionCls.LangSel()
+        If LangFile <> "Auto-select" Then
+            If Not My.Computer.FileSystem.FileExists(FunctionCls.AppInfoDirectoryPath & "\lang\" & LangFile) Then
+                MsgBox(LangFile & " not found")
                 Exit Sub
             End If
-            Dim Reader As New XmlTextReader(New StreamReader(FunctionCls.AppInfoDirectoryPath & "\lang\" & LF, Encoding.UTF8))
+            Dim Reader As New XmlTextReader(New StreamReader(FunctionCls.AppInfoDirectoryPath & "\lang\" & LangFile, Encoding.UTF8))
             Reader.XmlResolver = Nothing
             Try
                 ' A text is an element's or an attribute's: the main window's many texts stand as
@@ -122,9 +122,9 @@ Partial Public Class MainForm
                         Texts(Name) = Reader.ReadString()
                     End If
                 End While
-                Dim FontNameL As String = If(Environment.OSVersion.Version.Major < 6 AndAlso Texts.ContainsKey("FontNameXP"), "FontNameXP", "FontName")
-                If Texts.ContainsKey(FontNameL) Then
-                    Texts("Font") = New Font(CStr(Texts(FontNameL)), If(Texts.ContainsKey("FontSize"), CSng(Texts("FontSize")), MainPanel.Font.Size))
+                Dim FontKey As String = If(Environment.OSVersion.Version.Major < 6 AndAlso Texts.ContainsKey("FontNameXP"), "FontNameXP", "FontName")
+                If Texts.ContainsKey(FontKey) Then
+                    Texts("Font") = New Font(CStr(Texts(FontKey)), If(Texts.ContainsKey("FontSize"), CSng(Texts("FontSize")), MainPanel.Font.Size))
                 End If
             Catch ex As Exception
                 MsgBox("LANG_LOAD_ERROR :" & ex.Message)
@@ -135,7 +135,7 @@ Partial Public Class MainForm
 
         MainPanel.Font = Texts("Font")
         PopupMenu.Font = Texts("Font")
-        For Each C As Object In Controls
+        For Each C As Object In Translatable
             If Texts.ContainsKey("MainForm" & C.Name) Then C.Text = Texts("MainForm" & C.Name)
         Next
         For Each F In Fields
@@ -313,8 +313,8 @@ Partial Public Class MainForm
         For i As Integer = 1 To 8
             If DirectCast(ThreadMPEG12H264OnlyToolStripMenuItem.DropDownItems(i), ToolStripMenuItem).Checked Then Lavd.Add("threads=" & i)
         Next
-        Dim Debug As Integer = If(VisualizeMotionVectorsToolStripMenuItem.Checked, &H40, 0) Or If(VisualizeBlockTypesToolStripMenuItem.Checked, &H4000, 0)
-        If Debug <> 0 Then Lavd.Add("debug=" & Debug)
+        Dim DebugFlags As Integer = If(VisualizeMotionVectorsToolStripMenuItem.Checked, &H40, 0) Or If(VisualizeBlockTypesToolStripMenuItem.Checked, &H4000, 0)
+        If DebugFlags <> 0 Then Lavd.Add("debug=" & DebugFlags)
         If Lavd.Count > 0 Then O.Append(" -lavdopts " & String.Join(":", Lavd))
         If VisualizeMotionVectorsToolStripMenuItem.Checked Then O.Append(" -noslices")
 
@@ -476,7 +476,7 @@ Partial Public Class MainForm
     ''' Fills the audio and subtitle menus from the streams the engine reported, once its first
     ''' status line has come, and picks again the streams chosen before a restart.
     ''' </summary>
-    Private Sub DetailAudioInfo()
+    Private Sub DetailStreamInfo()
         If Not ProcessV Then Exit Sub
         DetailInfoBool = True
         DetailStreamInfoTimer.Enabled = False
@@ -703,10 +703,10 @@ Partial Public Class MainForm
 
 #Region " Options, video area, window "
 
-    Private Sub ShowOSD(ByVal Text As String)
+    Private Sub ShowOSD(ByVal Message As String)
         LMoveTimer2.Enabled = False : LMoveTimer.Enabled = False
         LTimer.Enabled = False
-        OSDLabel.Text = Text
+        OSDLabel.Text = Message
         OSDLabel.Visible = True
         LTimer.Enabled = True
     End Sub
@@ -949,11 +949,11 @@ Partial Public Class MainForm
     ''' </summary>
     Private Sub BottomPanelTimer_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles BottomPanelTimer.Tick
         If BottomPanel.Visible Then BottomPanelH = BottomPanel.Height
-        Dim Show As Boolean = FormBorderStyle <> FormBorderStyle.None OrElse Not BVFullToolStripMenuItem.Checked _
+        Dim ShowBar As Boolean = FormBorderStyle <> FormBorderStyle.None OrElse Not BVFullToolStripMenuItem.Checked _
                               OrElse PointToClient(MousePosition).Y >= ClientSize.Height - BottomPanelH
-        If BottomPanel.Visible <> Show Then
-            BottomPanel.Visible = Show
-            VideoWindowOutPanel.Height = MainPanel.ClientSize.Height - If(Show, BottomPanel.Height, 0)
+        If BottomPanel.Visible <> ShowBar Then
+            BottomPanel.Visible = ShowBar
+            VideoWindowOutPanel.Height = MainPanel.ClientSize.Height - If(ShowBar, BottomPanel.Height, 0)
         End If
     End Sub
 

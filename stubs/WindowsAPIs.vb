@@ -1,8 +1,9 @@
 ' Stand-in for the kernel32 calls LMPlayer makes on the engine's process and pipes (ReadFile,
 ' WriteFile, PeekNamedPipe, WaitForMultipleObjects, CloseHandle, TerminateProcess), written in
 ' managed code so that it runs under Mono as well as .NET. CreateChildProcess starts the engine
-' with piped standard input and output; a reader thread buffers what the child writes, so that
-' PeekNamedPipe can tell how many bytes wait and ReadFile hands them over.
+' with piped standard input and output; two reader threads (standard output and standard error)
+' buffer what the child writes, so that PeekNamedPipe can tell how many bytes wait and ReadFile
+' hands them over.
 Imports System.IO
 Imports System.Threading
 Imports System.Runtime.InteropServices
@@ -53,8 +54,7 @@ Public NotInheritable Class WindowsAPIs
             ByHandle(OutputHandle) = C
         End SyncLock
         For Each Source As Stream In {C.Process.StandardOutput.BaseStream, C.Process.StandardError.BaseStream}
-            Dim S As Stream = Source
-            Dim T As New Thread(Sub() Pump(C, S))
+            Dim T As New Thread(Sub() Pump(C, Source))
             T.IsBackground = True
             T.Start()
         Next
@@ -168,7 +168,7 @@ Public NotInheritable Class WindowsAPIs
     End Function
 
     ''' <summary>
-    ''' Ends the child process with ExitCode; where /proc tells, the processes it forked (the
+    ''' Ends the child process (ExitCode is not used); where /proc tells, the processes it forked (the
     ''' engine's stream cache) end with it, as its threads do on Windows.
     ''' </summary>
     Public Shared Function TerminateProcess(ByVal ProcessHandle As IntPtr, ByVal ExitCode As UInteger) As Boolean
