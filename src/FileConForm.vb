@@ -12,8 +12,8 @@ Public Class FileConForm
     ''' <summary>
     ''' Associates an extension with a ProgID. The extension key's default value names the ProgID,
     ''' and the ProgID's "open" and "play" verbs both run this executable, its path in quotes, with
-    ''' "%l", the long file name. PlayVerbLabel is the label of the "play" verb. On Error Resume Next
-    ''' skips any failed write, such as one without write access, and goes on to the next.
+    ''' "%l", the long file name. PlayVerbLabel is the label of the "play" verb. On Error Resume
+    ''' Next skips any failed write, such as one without write access, and goes on to the next.
     ''' </summary>
     Private Sub RegCreate(ByVal Extension, ByVal ProgId, ByVal PlayVerbLabel, ByVal IconPath)
         On Error Resume Next

@@ -484,8 +484,8 @@ Public Class PlaylistForm
         Else
             SearchIndex = SelIndex + 1
 
-            ' SearchRestarted marks that the search already restarted from the top, so the restart
-            ' question is asked only once per search.
+            ' SearchRestarted marks that the search already restarted from the top, so the
+            ' restart question is asked only once per search.
             If SearchIndex > ListView1.Items.Count - 1 AndAlso SearchRestarted = False Then
                 If DialogResult.Yes = MessageBox.Show(PlaylistsearchDnonestr & vbCrLf & PlaylistsearchFirststr, Playlistnotificationstr, MessageBoxButtons.YesNo, MessageBoxIcon.Question) Then
                     SearchIndex = 0
@@ -504,8 +504,8 @@ search:
             lvi.BackColor = System.Drawing.Color.FromName("Window")
         Next
 
-        ' Every matching title is highlighted. AnyMatch records whether any match exists. InStr returns a
-        ' position, and CompareMethod.Text ignores case.
+        ' Every matching title is highlighted. AnyMatch records whether any match exists. InStr
+        ' returns a position, and CompareMethod.Text ignores case.
         For H = 0 To ListView1.Items.Count - 1
             If InStr(ListView1.Items(H).SubItems(0).Text, DataSearchTextBox.Text, CompareMethod.Text) Then
                 ListView1.Items(H).BackColor = System.Drawing.Color.LemonChiffon
