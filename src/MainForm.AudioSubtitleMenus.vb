@@ -437,9 +437,9 @@ Partial Public Class MainForm
         ' +StartTimeOffset, not zero.
         sub_delayV = 0
         If submode = "ass" Then
-            ' The value sent combines sub_delayV with StartTimeOffset: it is subtracted in "ass" mode
-            ' and added otherwise. For example, sub_delayV 0.2 with StartTimeOffset 1 sends -0.8 in
-            ' "ass" mode and 1.2 otherwise.
+            ' The value sent combines sub_delayV with StartTimeOffset: it is subtracted in "ass"
+            ' mode and added otherwise. For example, sub_delayV 0.2 with StartTimeOffset 1 sends
+            ' -0.8 in "ass" mode and 1.2 otherwise.
             MsgSend("pausing_keep_force sub_delay " & sub_delayV - StartTimeOffset & " 1 ")
         Else
             MsgSend("pausing_keep_force sub_delay " & sub_delayV + StartTimeOffset & " 1 ")

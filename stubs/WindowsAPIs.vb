@@ -168,8 +168,8 @@ Public NotInheritable Class WindowsAPIs
     End Function
 
     ''' <summary>
-    ''' Ends the child process (ExitCode is not used); where /proc tells, the processes it forked (the
-    ''' engine's stream cache) end with it, as its threads do on Windows.
+    ''' Ends the child process (ExitCode is not used); where /proc tells, the processes it forked
+    ''' (the engine's stream cache) end with it, as its threads do on Windows.
     ''' </summary>
     Public Shared Function TerminateProcess(ByVal ProcessHandle As IntPtr, ByVal ExitCode As UInteger) As Boolean
         Dim C As Child = Find(ProcessHandle)

@@ -3,7 +3,10 @@ Imports System.Reflection
 
 Public Class StartupTests
 
-    ''' <summary>Runs Program with Arguments under Mono, with a home of its own, and gives back its process (ended, unless Wait is False).</summary>
+    ''' <summary>
+    ''' Runs Program with Arguments under Mono, with a home of its own, and gives back its process
+    ''' (ended, unless Wait is False).
+    ''' </summary>
     Private Shared Function Child(ByVal Program As String, ByVal Arguments As String, ByVal Home As String, Optional ByVal Wait As Boolean = True) As Process
         Dim Info As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, Program) & """ " & Arguments)
         Info.UseShellExecute = False
